@@ -1,0 +1,65 @@
+Partial Class Form_Main
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TextBox_SUPP1 As System.Windows.Forms.TextBox
+    Friend WithEvents ContextMenu_File As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_Open As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_Project As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Exit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenu_Help As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem_Example As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TextBox_RESULT1_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT1 As System.Windows.Forms.TextBox
+    Friend WithEvents RichTextBox_Result As System.Windows.Forms.RichTextBox
+    Friend WithEvents Button_Reset As System.Windows.Forms.Button
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_BEAM6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_BEAM5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT2_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox23 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT6_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox45 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT6 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT5_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox41 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT5 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT4_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox37 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT4 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT3_2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_RESULT3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox39 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents Button_Draw As System.Windows.Forms.Button
+    Friend WithEvents Panel_Drawing As System.Windows.Forms.Panel
+    Friend WithEvents Button_Zoomout As System.Windows.Forms.Button
+    Friend WithEvents Button_ZoomIn As System.Windows.Forms.Button
+    Friend WithEvents Panel_Result As System.Windows.Forms.Panel
+    Friend WithEvents Button_Print As System.Windows.Forms.Button
+    Friend WithEvents PrintDialog As System.Windows.Forms.PrintDialog
+    Friend WithEvents PrintDocument As System.Drawing.Printing.PrintDocument
+    Friend WithEvents PrintPreviewDialog As System.Windows.Forms.PrintPreviewDialog
+    Friend WithEvents Button_Pan As System.Windows.Forms.Button
+    Friend WithEvents CheckBox_OPTDEFORM As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox_OPTSC As System.Windows.Forms.CheckBox
+    Friend WithEvents ToolStripMenuItem_New As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_SaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem_Export As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_Help As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem_About As System.Windows.Forms.ToolStripMenuItem
+
+End Class

@@ -1,0 +1,27 @@
+Public Class Form_BoltGrade
+    Private Sub Form_BoltGrade_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        Me.BOLT_GRADETableAdapter.Fill(Me.DatabaseDataSet.BOLT_GRADE)
+        ' Main form stays locked until FormClosing unlocks it.
+        Form_Main.Enabled = False
+    End Sub
+
+    Private Sub Button_OK_Click(sender As System.Object, e As System.EventArgs) Handles Button_OK.Click
+        ' The value comes from the BOLT_NAME column, set as ValueMember.
+        Form_Main.TextBox_BOLT1.Text = ListBox.SelectedValue
+        Me.Close()
+    End Sub
+
+    Private Sub Button_Cancel_Click(sender As System.Object, e As System.EventArgs) Handles Button_Cancel.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Runs on OK, Cancel or title-bar close, so the main form is always unlocked.
+    ''' </summary>
+    Private Sub Form_BoltGrade_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        Form_Main.Enabled = True
+        If Form_Main.CanDraw() Then
+            Form_Main.Panel_Draw(Form_Main.Panel_Drawing.CreateGraphics(), 10, 10)
+        End If
+    End Sub
+End Class
