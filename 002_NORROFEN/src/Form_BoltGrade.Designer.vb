@@ -27,8 +27,8 @@ Partial Class Form_BoltGrade
         Me.Button_OK = New System.Windows.Forms.Button()
         Me.ListBox = New System.Windows.Forms.ListBox()
         Me.BOLTGRADEBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.DatabaseDataSet = New NORROFEN.databaseDataSet()
-        Me.BOLT_GRADETableAdapter = New NORROFEN.databaseDataSetTableAdapters.BOLT_GRADETableAdapter()
+        Me.DatabaseDataSet = New databaseDataSet()
+        Me.BOLT_GRADETableAdapter = New databaseDataSetTableAdapters.BOLT_GRADETableAdapter()
         CType(Me.BOLTGRADEBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DatabaseDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -101,7 +101,7 @@ Partial Class Form_BoltGrade
     Friend WithEvents Button_Cancel As System.Windows.Forms.Button
     Friend WithEvents Button_OK As System.Windows.Forms.Button
     Friend WithEvents ListBox As System.Windows.Forms.ListBox
-    Friend WithEvents DatabaseDataSet As NORROFEN.databaseDataSet
+    Friend WithEvents DatabaseDataSet As databaseDataSet
     Friend WithEvents BOLTGRADEBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents BOLT_GRADETableAdapter As NORROFEN.databaseDataSetTableAdapters.BOLT_GRADETableAdapter
+    Friend WithEvents BOLT_GRADETableAdapter As databaseDataSetTableAdapters.BOLT_GRADETableAdapter
 End Class

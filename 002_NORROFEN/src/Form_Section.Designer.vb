@@ -27,12 +27,12 @@ Partial Class Form_Section
         Me.Button_Cancel = New System.Windows.Forms.Button
         Me.Button_OK = New System.Windows.Forms.Button
         Me.CheckBox = New System.Windows.Forms.CheckBox
-        Me.DatabaseDataSet = New NORROFEN.databaseDataSet
+        Me.DatabaseDataSet = New databaseDataSet
         Me.MemberSection2BindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.MemberSection2TableAdapter = New NORROFEN.databaseDataSetTableAdapters.MemberSection2TableAdapter
+        Me.MemberSection2TableAdapter = New databaseDataSetTableAdapters.MemberSection2TableAdapter
         Me.ListBox1 = New System.Windows.Forms.ListBox
         Me.MemberSectionBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.MemberSectionTableAdapter = New NORROFEN.databaseDataSetTableAdapters.MemberSectionTableAdapter
+        Me.MemberSectionTableAdapter = New databaseDataSetTableAdapters.MemberSectionTableAdapter
         CType(Me.DatabaseDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MemberSection2BindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MemberSectionBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -144,11 +144,11 @@ Partial Class Form_Section
     Friend WithEvents ListBox As System.Windows.Forms.ListBox
     Friend WithEvents Button_Cancel As System.Windows.Forms.Button
     Friend WithEvents Button_OK As System.Windows.Forms.Button
-    Friend WithEvents DatabaseDataSet As NORROFEN.databaseDataSet
+    Friend WithEvents DatabaseDataSet As databaseDataSet
     Friend WithEvents CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents MemberSection2BindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents MemberSection2TableAdapter As NORROFEN.databaseDataSetTableAdapters.MemberSection2TableAdapter
+    Friend WithEvents MemberSection2TableAdapter As databaseDataSetTableAdapters.MemberSection2TableAdapter
     Friend WithEvents ListBox1 As System.Windows.Forms.ListBox
     Friend WithEvents MemberSectionBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents MemberSectionTableAdapter As NORROFEN.databaseDataSetTableAdapters.MemberSectionTableAdapter
+    Friend WithEvents MemberSectionTableAdapter As databaseDataSetTableAdapters.MemberSectionTableAdapter
 End Class

@@ -27,8 +27,8 @@ Partial Class Form_BeamGrade
         Me.Button_OK = New System.Windows.Forms.Button()
         Me.ListBox = New System.Windows.Forms.ListBox()
         Me.BEAMGRADEBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.DatabaseDataSet = New FENRATRO.databaseDataSet()
-        Me.BEAM_GRADETableAdapter = New FENRATRO.databaseDataSetTableAdapters.BEAM_GRADETableAdapter()
+        Me.DatabaseDataSet = New databaseDataSet()
+        Me.BEAM_GRADETableAdapter = New databaseDataSetTableAdapters.BEAM_GRADETableAdapter()
         CType(Me.BEAMGRADEBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DatabaseDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -101,7 +101,7 @@ Partial Class Form_BeamGrade
     Friend WithEvents Button_Cancel As System.Windows.Forms.Button
     Friend WithEvents Button_OK As System.Windows.Forms.Button
     Friend WithEvents ListBox As System.Windows.Forms.ListBox
-    Friend WithEvents DatabaseDataSet As FENRATRO.databaseDataSet
+    Friend WithEvents DatabaseDataSet As databaseDataSet
     Friend WithEvents BEAMGRADEBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents BEAM_GRADETableAdapter As FENRATRO.databaseDataSetTableAdapters.BEAM_GRADETableAdapter
+    Friend WithEvents BEAM_GRADETableAdapter As databaseDataSetTableAdapters.BEAM_GRADETableAdapter
 End Class

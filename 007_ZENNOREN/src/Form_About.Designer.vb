@@ -150,7 +150,7 @@ Partial Class Form_About
         '
         'PictureBox1
         '
-        Me.PictureBox1.Image = Global.ZENNOREN.My.Resources.Resources.About_Logo
+        Me.PictureBox1.Image = My.Resources.Resources.About_Logo
         Me.PictureBox1.Location = New System.Drawing.Point(159, 3)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(326, 106)

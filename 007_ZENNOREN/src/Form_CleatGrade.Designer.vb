@@ -27,8 +27,8 @@ Partial Class Form_CleatGrade
         Me.Button_OK = New System.Windows.Forms.Button()
         Me.ListBox = New System.Windows.Forms.ListBox()
         Me.CLEATGRADEBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.DatabaseDataSet = New ZENNOREN.databaseDataSet()
-        Me.CLEAT_GRADETableAdapter = New ZENNOREN.databaseDataSetTableAdapters.CLEAT_GRADETableAdapter()
+        Me.DatabaseDataSet = New databaseDataSet()
+        Me.CLEAT_GRADETableAdapter = New databaseDataSetTableAdapters.CLEAT_GRADETableAdapter()
         CType(Me.CLEATGRADEBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DatabaseDataSet, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -101,7 +101,7 @@ Partial Class Form_CleatGrade
     Friend WithEvents Button_Cancel As System.Windows.Forms.Button
     Friend WithEvents Button_OK As System.Windows.Forms.Button
     Friend WithEvents ListBox As System.Windows.Forms.ListBox
-    Friend WithEvents DatabaseDataSet As ZENNOREN.databaseDataSet
+    Friend WithEvents DatabaseDataSet As databaseDataSet
     Friend WithEvents CLEATGRADEBindingSource As System.Windows.Forms.BindingSource
-    Friend WithEvents CLEAT_GRADETableAdapter As ZENNOREN.databaseDataSetTableAdapters.CLEAT_GRADETableAdapter
+    Friend WithEvents CLEAT_GRADETableAdapter As databaseDataSetTableAdapters.CLEAT_GRADETableAdapter
 End Class
