@@ -1,0 +1,49 @@
+Imports Xunit
+Imports BECOND_MAIN
+
+Public Class LauncherTests
+
+    ''' <summary>The command lines of the processes now running that name the given program.</summary>
+    Private Shared Function Running(ByVal program As String) As List(Of Integer)
+        Dim found As New List(Of Integer)
+        For Each folder In IO.Directory.GetDirectories("/proc")
+            Dim pid As Integer
+            If Integer.TryParse(IO.Path.GetFileName(folder), pid) Then
+                Try
+                    If IO.File.ReadAllText(folder & "/cmdline").Contains(program) Then found.Add(pid)
+                Catch ex As IO.IOException
+                Catch ex As UnauthorizedAccessException
+                End Try
+            End If
+        Next
+        Return found
+    End Function
+
+    <Fact>
+    Public Sub A_button_starts_the_tool_of_its_name_from_the_launchers_folder()
+        Dim launcher As New Form_BECOND
+        launcher.Show()
+        Dim before = Running(Application.StartupPath & "/FENRATRO.exe")
+        launcher.Button_FENRATRO.PerformClick()
+        Dim started As List(Of Integer) = Nothing
+        For i = 1 To 100
+            started = Running("FENRATRO.exe").Except(before).ToList()
+            If started.Count > 0 Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Assert.NotEmpty(started)
+        For Each pid In started
+            Process.GetProcessById(pid).Kill()
+        Next
+        launcher.Close()
+    End Sub
+
+    <Fact>
+    Public Sub The_BMEPW_button_fails_because_no_BMEPW_program_is_built()
+        Dim launcher As New Form_BECOND
+        launcher.Show()
+        Assert.False(IO.File.Exists(IO.Path.Combine(Application.StartupPath, "BMEPW.exe")))
+        Assert.ThrowsAny(Of Exception)(Sub() launcher.Button_BMEPW.PerformClick())
+        launcher.Close()
+    End Sub
+End Class
