@@ -19,10 +19,10 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs a job that may open modal message boxes; each one is closed as soon as it shows, and
-    ''' the texts they showed are returned in order.
+    ''' Runs a job that may open modal message boxes or dialogs; each is answered with reply as soon
+    ''' as it shows (closed, where reply is None), and the texts they showed are returned in order.
     ''' </summary>
-    Public Function Answering(ByVal job As Action) As List(Of String)
+    Public Function Answering(ByVal job As Action, Optional ByVal reply As DialogResult = DialogResult.None) As List(Of String)
         Dim shown As New List(Of String)
         Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
@@ -31,7 +31,7 @@ Public Module Ui
                 For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
                     If Not before.Contains(f) AndAlso f.Modal Then
                         shown.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text).Concat({f.Text}).Where(Function(t) t <> "")))
-                        f.Close()
+                        If reply = DialogResult.None Then f.Close() Else f.DialogResult = reply
                     End If
                 Next
             End Sub
