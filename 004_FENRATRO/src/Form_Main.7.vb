@@ -388,12 +388,12 @@ Partial Public Class Form_Main
           ' staggers the rows. The circles are Bolt_d / 2 across, not rounded, with their top-left
           ' corner on the point.
           If j Mod 2 = 1 Then
-            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           Else
-            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Red, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           End If
 
@@ -403,12 +403,12 @@ Partial Public Class Form_Main
         ' Here yellow needs more than 0.5, so an exact 0.5 stays green in this view.
         For j As Integer = 1 To req
           If j Mod 2 = 1 Then
-            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           Else
-            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           End If
 
@@ -417,12 +417,12 @@ Partial Public Class Form_Main
       Else
         For j As Integer = 1 To req
           If j Mod 2 = 1 Then
-            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           Else
-            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+            MyGraphics.FillEllipse(Brushes.Lime, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
           End If
 
@@ -450,12 +450,12 @@ Partial Public Class Form_Main
       'Bolts
       For j As Integer = 1 To req
         If j Mod 2 = 1 Then
-          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
         Else
-          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
-          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + dx1 + dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
+          MyGraphics.DrawEllipse(BPen, xPosi + sx + a1 + dx1 + dx3 * (j - 1), yPosi + 50 + Flange_z - dx1 - dy1, CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
 
         End If
       Next
