@@ -80,19 +80,17 @@ function block(anv, ant, fu) { return 0.30 * fu * anv + 0.50 * fu * ant }
 
 # ---- report and DUMP.out -----------------------------------------------------------------------
 function say(s) { print s > OUT }
-function show(label, v) { say(sprintf("  %-38s %s", label, v)) }
+function show(label, v) { say(sprintf("  %-24s %s", label, v)) }
 
-# A ratio is demand over capacity; no capacity at all gives 9999.99. The line in the report
-# gives both in kN; Passed/Failed is judged on the ratio rounded to two decimals, as the tools do.
+# A ratio is demand over capacity; no capacity at all gives 9999.99. The report gives the ratio,
+# Passed or Failed (judged on the ratio rounded to two decimals, as the tools do), and under it
+# the demand and the capacity in kN. Lines stay within the width of the tools' report box.
 function ratio(name, dem, cap,    r) {
     r = (cap > 0 ? dem / cap : 9999.99)
     if (r > 9999.99) r = 9999.99
-    say(sprintf("  %-38s %12.2f %13.2f %9.2f  %s", name, dem / 1000, cap / 1000, r, \
-        (sprintf("%.2f", r) + 0 > 1 ? "Failed" : "Passed")))
+    say(sprintf("  %-38s %5.2f  %s", name, r, (sprintf("%.2f", r) + 0 > 1 ? "Failed" : "Passed")))
+    say(sprintf("      %.2f kN / %.2f kN", dem / 1000, cap / 1000))
     return r
-}
-function ratiohead() {
-    say(sprintf("  %-38s %12s %13s %9s", "", "demand (kN)", "capacity (kN)", "ratio"))
 }
 
 # DUMP.out: lines of five 15-character fields (%15.4f), zero where the tool reads nothing.
