@@ -85,18 +85,18 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPen, x + Beam_w + Cleat_x + dim_x, y + 50, x + Beam_w + Cleat_x + dim_x, y + 50 + d)
 
         'e2
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge)
         ' Each dimension end gets a 2 px chevron pointing outward.
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + 2)
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + 2)
 
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text - 2)
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text - 2)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + edge - 2)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + edge - 2)
         MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x + Beam_w + Cleat_x + 20, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text / 2 - 8)
 
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y)
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text + 2)
-        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text + 2)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - edge, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - edge, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - edge + 2)
+        MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y - edge, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - edge + 2)
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + Cleat_y, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x + Beam_w + Cleat_x + 20, y + 50 + (d - Cleat_y) / 2 + Cleat_y - TextBox_DIST2.Text / 2 - 8)
@@ -106,11 +106,11 @@ Partial Public Class Form_Main
         ' Only gaps between bolts get a dimension, so n bolts give n - 1 labels and a single bolt
         ' gives none.
         While j < CInt(TextBox_BOLT2.Text)
-            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + j * TextBox_DIST3.Text)
-            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text + 2)
-            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text + 2)
-            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + j * TextBox_DIST3.Text, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + j * TextBox_DIST3.Text - 2)
-            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + j * TextBox_DIST3.Text, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + j * TextBox_DIST3.Text - 2)
+            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + (j - 1) * c, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + j * c)
+            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + (j - 1) * c, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + edge + (j - 1) * c + 2)
+            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + (j - 1) * c, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + edge + (j - 1) * c + 2)
+            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + j * c, x + Beam_w + Cleat_x + 15 - 2, y + 50 + (d - Cleat_y) / 2 + edge + j * c - 2)
+            MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 15, y + 50 + (d - Cleat_y) / 2 + edge + j * c, x + Beam_w + Cleat_x + 15 + 2, y + 50 + (d - Cleat_y) / 2 + edge + j * c - 2)
 
             MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x + Beam_w + Cleat_x + 20, y + 50 + (d - Cleat_y) / 2 + TextBox_DIST2.Text + (j - 1) * TextBox_DIST3.Text + TextBox_DIST3.Text / 2 - 8)
 
@@ -382,7 +382,7 @@ Partial Public Class Form_Main
         Button_Reset_Click(Me, e)
     End Sub
 
-    Private Sub ToolStripMenuItem_Export_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_Export.Click
+    Private Sub ToolStripMenuItem_Export_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem_Export.Click, Button_DXF.Click
         Try
             Dim SaveFileDialog1 As New SaveFileDialog
             SaveFileDialog1.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
