@@ -303,6 +303,8 @@ Partial Public Class Form_Main
                     Transform_y = 0
                     Zoom_x = 1
                     Zoom_y = 1
+                    ' The page paints first, so it does not paint over the drawing.
+                    Application.DoEvents()
                     Panel_Draw_Result(Panel_Result.CreateGraphics(), 10, 10)
 
                     check_dimention = 0
@@ -347,6 +349,8 @@ Partial Public Class Form_Main
                 Transform_y = 0
                 Zoom_x = 1
                 Zoom_y = 1
+                ' The page paints first, so it does not paint over the drawing.
+                Application.DoEvents()
                 Panel_Draw(Panel_Drawing.CreateGraphics(), 10, 10)
             End If
         End If
