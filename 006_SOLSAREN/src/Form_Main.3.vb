@@ -139,7 +139,7 @@ Partial Public Class Form_Main
         For n_vert = 1 To (CInt(TextBox_BOLT2.Text)) : For n_hor = 1 To (CInt(TextBox_BOLT3.Text))
                 ' The outlines are drawn after the fills and use the unrounded BOLT4 / 2 as their
                 ' size.
-                MyGraphics.DrawEllipse(BPen3, xLoc + Offset_width + x + y + (n_hor - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), yLoc + 50 + (Width - Cleat_y) / 2 + y + (n_vert - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                MyGraphics.DrawEllipse(BPen3, xLoc + Offset_width + x + y + (n_hor - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), yLoc + 50 + (Width - Cleat_y) / 2 + y + (n_vert - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
             Next n_hor : Next n_vert
 
         ' Контур полки двутавра

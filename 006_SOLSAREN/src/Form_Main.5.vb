@@ -594,7 +594,7 @@ Partial Public Class Form_Main
 
     End Sub
 
-    Private Sub ToolStripMenuItem_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem_About_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_About.Click
 
         Form_About.Show()
 
