@@ -3,17 +3,6 @@ Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Declared without a type, these are Object and are converted to Single at each transform
-    ''' call. A value that cannot convert throws at draw time.
-    ''' </summary>
-    Dim Zoom_y
-    Dim Transform_x
-    Dim Transform_y
-    Dim BPen2 As Pen
-    Dim BPen3 As Pen
-    Dim BPenLine As Pen
-
-    ''' <summary>
     ''' The MyGraphics parameter hides the field of the same name, so everything here draws on the
     ''' caller's Graphics. xPos and yPos are the left edge and top of the drawing before zoom.
     ''' </summary>

@@ -165,7 +165,7 @@ Partial Public Class Form_Main
             Next
             For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                 For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                    MyGraphics.DrawEllipse(BPen3, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CInt(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                    MyGraphics.DrawEllipse(BPen3, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CInt(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                 Next
             Next
 
@@ -309,20 +309,20 @@ Partial Public Class Form_Main
             If TextBox_RESULT6.Text > 0.9 Then
                 For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                     For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                        MyGraphics.FillEllipse(Brushes.Red, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                        MyGraphics.FillEllipse(Brushes.Red, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                     Next
                 Next
             Else
                 If TextBox_RESULT6.Text >= 0.5 Then
                     For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                         For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                            MyGraphics.FillEllipse(Brushes.Yellow, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                            MyGraphics.FillEllipse(Brushes.Yellow, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                         Next
                     Next
                 Else
                     For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                         For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                            MyGraphics.FillEllipse(Brushes.Lime, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                            MyGraphics.FillEllipse(Brushes.Lime, x_Start + ELEC_backing / 2 + Cleat_backing / 2 + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                         Next
                     Next
                 End If
@@ -356,20 +356,20 @@ Partial Public Class Form_Main
                 If TextBox_RESULT6.Text > 0.9 Then
                     For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                         For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                            MyGraphics.FillEllipse(Brushes.Red, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                            MyGraphics.FillEllipse(Brushes.Red, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                         Next
                     Next
                 Else
                     If TextBox_RESULT6.Text >= 0.5 Then
                         For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                             For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                                MyGraphics.FillEllipse(Brushes.Yellow, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                                MyGraphics.FillEllipse(Brushes.Yellow, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                             Next
                         Next
                     Else
                         For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                             For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
-                                MyGraphics.FillEllipse(Brushes.Lime, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), TextBox_BOLT4.Text / 2, TextBox_BOLT4.Text / 2)
+                                MyGraphics.FillEllipse(Brushes.Lime, x_Start + ELEC_backing / 2 - Cleat_backing / 2 - StxL - StxR - (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CSng(TextBox_BOLT4.Text / 4), CSng(TextBox_BOLT4.Text / 2), CSng(TextBox_BOLT4.Text / 2))
                             Next
                         Next
                     End If

@@ -150,6 +150,8 @@ Imports System.IO
   Dim x1, y1 As Integer
   ' the flag used to draw
   Dim Drawflag As Boolean = False, Moveflag As Boolean = False
+  ' the view that Button_XY (0) and Button_XZ (1) select
+  Dim Show_Flag As Integer = 0
   ''' <summary>
   ''' Nothing is assigned here, so MyGraphics is Nothing until some code sets it. A Graphics
   ''' obtained from a control is tied to that control's window.
