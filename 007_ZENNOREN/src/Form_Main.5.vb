@@ -127,7 +127,8 @@ Partial Public Class Form_Main
                     Transform_y = 0
                     Zoom_x = 1
                     Zoom_y = 1
-
+                    ' The page paints first, so it does not paint over the drawing.
+                    Application.DoEvents()
                     Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
 
                     ' The plate (c) must fit between the flanges and their fillets. With BEAM4=15
@@ -148,6 +149,8 @@ Partial Public Class Form_Main
                 Transform_y = 0
                 Zoom_x = 1
                 Zoom_y = 1
+                ' The page paints first, so it does not paint over the drawing.
+                Application.DoEvents()
                 Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
             End If
 
