@@ -427,8 +427,8 @@ Partial Public Class Form_Main
         If Print_Page = 0 Then
             Draw_Bitmap(e.Graphics, 0, 0)
         End If
-        Dim Bit_one As New Bitmap(Application.StartupPath & "\bin\drawing_FENRATRO.jpg")
-        Dim Bit_two As New Bitmap(Application.StartupPath & "\bin\drawing_FENRATRO2.jpg")
+        Dim Bit_one As New Bitmap(Application.StartupPath & "/bin/drawing_FENRATRO.jpg")
+        Dim Bit_two As New Bitmap(Application.StartupPath & "/bin/drawing_FENRATRO2.jpg")
 
         Try
             ' Draws the frame.

@@ -308,8 +308,9 @@ Partial Public Class Form_Main
         MyGraphics.DrawString(HBeam_conn, Font_label, Brushes.MidnightBlue, xPos + PBean + dim_g1 + xint + 15, yPos + 50 + HBeam_conn / 2 - MyGraphics_measure.MeasureString(HBeam_conn, Font_label).Height / 2)
 
         ' The bin folder must already exist, or GDI+ throws ExternalException. The elevation is
-        ' saved before the plan is drawn, so a failure here leaves no plan file.
-        myimage.Save(Application.StartupPath & "\bin\drawing_FENRATRO.jpg")
+        ' saved before the plan is drawn, so a failure here leaves no plan file. The path takes a
+        ' slash: GDI+ gets the path as it is, which MONO_IOMAP does not map.
+        myimage.Save(Application.StartupPath & "/bin/drawing_FENRATRO.jpg")
 
         'bitmap for hole distances
         MyGraphics_hole.DrawRectangle(BPen, xPos, yPos, PBean, Flange_z + 100)
@@ -421,7 +422,7 @@ Partial Public Class Form_Main
         MyGraphics_hole.DrawString(stag4, Font_label, Brushes.MidnightBlue, xPos + PBean + Flange_x + 30, yPos + 50 + stag1 + stag2 + stag4 / 2 - MyGraphics_measure.MeasureString(stag4, Font_label).Height / 2)
 
         ' Same folder rule as the first save; each call replaces the file.
-        myimage2.Save(Application.StartupPath & "\bin\drawing_FENRATRO2.jpg")
+        myimage2.Save(Application.StartupPath & "/bin/drawing_FENRATRO2.jpg")
 
     End Sub
 
