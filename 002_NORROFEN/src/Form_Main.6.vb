@@ -125,8 +125,9 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 40, y + 50 + (d - Cleat_y) / 2 + Cleat_y, x + Beam_w + Cleat_x + 40 - 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, x + Beam_w + Cleat_x + 40, y + 50 + (d - Cleat_y) / 2 + Cleat_y, x + Beam_w + Cleat_x + 40 + 2, y + 50 + (d - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawString(Cleat_y, New Font("Courier New", 8), Brushes.MidnightBlue, x + Beam_w + Cleat_x + 45, y + 50 + (d - Cleat_y) / 2 + Cleat_y / 2 - 8)
-        ' The same file name is overwritten on every call.
-        MyBitmap.Save(Application.StartupPath & "\bin\drawing_NORROFEN.jpg")
+        ' The same file name is overwritten on every call. The native image writer does not map "\",
+        ' so the path is written with "/", which Windows takes as well.
+        MyBitmap.Save(Application.StartupPath & "/bin/drawing_NORROFEN.jpg")
     End Sub
 #End Region
 

@@ -4,10 +4,10 @@ Partial Public Class Form_Main
 #Region "TabControl changes"
 
     ''' <summary>
-    ''' Drawing goes through CreateGraphics and the panel does not keep it, so each resize redraws
-    ''' whichever drawing tab is showing.
+    ''' Drawing goes through CreateGraphics and the panel does not keep it, so each resize, and each
+    ''' repaint of a panel (after a tab change too), redraws whichever drawing tab is showing.
     ''' </summary>
-    Private Sub Form_Main_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form_Main_Resize(sender As Object, e As EventArgs) Handles Me.Resize, Panel_Drawing.Paint, Panel_Result.Paint
         If TabControl.SelectedIndex = 2 Then
             If CanDraw() Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
         End If

@@ -285,7 +285,7 @@ Partial Public Class Form_Main
         If Print_Page = 0 Then
             Draw_Bitmap(e.Graphics, 0, 0)
         End If
-        Dim Bit_one As New Bitmap(Application.StartupPath & "\bin\drawing_NORROFEN.jpg")
+        Dim Bit_one As New Bitmap(Application.StartupPath & "/bin/drawing_NORROFEN.jpg")
 
         Try
             ' Frame and title block.
