@@ -96,7 +96,8 @@ Partial Public Class Form_Main
 
     ''' <summary>
     ''' Draws the input drawing on a square bitmap big enough for it and saves it as
-    ''' bin\drawing_ZENNOREN.jpg for the printout.
+    ''' bin\drawing_ZENNOREN.jpg for the printout. The path takes a slash: GDI+ gets it as it is,
+    ''' which MONO_IOMAP does not map.
     ''' </summary>
     Private Sub Draw_Bitmap(ByVal MyGraphics As Graphics, ByVal xPos As Integer, ByVal yPos As Integer)
 
@@ -107,7 +108,7 @@ Partial Public Class Form_Main
 
         MyGraphics = Graphics.FromImage(Bitmap1)
         Panel_Draw(MyGraphics, xPos, yPos)
-        Bitmap1.Save(Application.StartupPath & "\bin\drawing_ZENNOREN.jpg")
+        Bitmap1.Save(Application.StartupPath & "/bin/drawing_ZENNOREN.jpg")
 
     End Sub
 
@@ -174,7 +175,7 @@ Partial Public Class Form_Main
                 End If
 
                 e.Graphics.DrawString("Side View", TitleFont3, Brushes.Black, leftMargin + 10, topMargin + 320)
-                Dim Bit_one As New Bitmap(Application.StartupPath & "\bin\drawing_ZENNOREN.jpg")
+                Dim Bit_one As New Bitmap(Application.StartupPath & "/bin/drawing_ZENNOREN.jpg")
                 e.Graphics.DrawImage(Bit_one, leftMargin + 10, topMargin + 340, 350, 350)
                 Bit_one.Dispose()
 
