@@ -133,6 +133,8 @@ Partial Public Class Form_Main
                     temp_max = boxes.Max(Function(box) CDbl(box.Text)).ToString("#0.00")
 
                     Me.Show()
+                    ' The page paints first, so it does not paint over the drawing.
+                    Application.DoEvents()
 
                     ' Pan and zoom are reset so the result drawing starts from the default view.
                     Transform_x = 0
@@ -172,6 +174,8 @@ Partial Public Class Form_Main
                 Transform_y = 0
                 Zoom_x = 1
                 Zoom_y = 1
+                ' The page paints first, so it does not paint over the drawing.
+                Application.DoEvents()
                 Panel_Draw(Panel_Drawing.CreateGraphics(), 10, 10)
             End If
         End If
@@ -289,6 +293,8 @@ Partial Public Class Form_Main
             Me.Text = "Angle Cleat Plate - " + File_Save
             ToolStripMenuItem_Save_Click(sender, e)
         End If
+        ' The dialog has covered the drawing.
+        Form_Main_Resize(Me, e)
     End Sub
 
     Private Sub ToolStripMenuItem_Export_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Export.Click, Button_DXF.Click
