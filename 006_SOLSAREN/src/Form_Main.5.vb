@@ -246,6 +246,8 @@ Partial Public Class Form_Main
                     Zoom_x = 1
                     Zoom_y = 1
 
+                    ' The page paints first, so it does not paint over the drawing.
+                    Application.DoEvents()
                     Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
 
                     'GC Condition 8.7.4.2
@@ -288,6 +290,8 @@ Partial Public Class Form_Main
                 Transform_y = 0
                 Zoom_x = 1
                 Zoom_y = 1
+                ' The page paints first, so it does not paint over the drawing.
+                Application.DoEvents()
                 Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
             End If
 
@@ -310,7 +314,7 @@ Partial Public Class Form_Main
 
     End Sub
 
-    Private Sub ToolStripMenuItem_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Export.Click
+    Private Sub ToolStripMenuItem_Export_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Export.Click, Button_DXF.Click
 
         Try
             Dim SaveFileDialog1 As New SaveFileDialog
