@@ -223,7 +223,8 @@ Partial Public Class Form_Main
                 mark = topMargin + 700
                 e.Graphics.DrawString("Side View", TitleFont3, Brushes.Black, leftMargin + 10, topMargin + 320, New StringFormat)
                 e.Graphics.DrawString("Top View", TitleFont3, Brushes.Black, leftMargin + 350, topMargin + 320, New StringFormat)
-                Using Bit_one As New Bitmap(Application.StartupPath & "\bin\drawing_ZENRARA.jpg"), Bit_two As New Bitmap(Application.StartupPath & "\bin\drawing_ZENRARA2.jpg")
+                ' GDI+ gets the path as it is, which MONO_IOMAP does not map, so it takes slashes.
+                Using Bit_one As New Bitmap(Application.StartupPath & "/bin/drawing_ZENRARA.jpg"), Bit_two As New Bitmap(Application.StartupPath & "/bin/drawing_ZENRARA2.jpg")
                     e.Graphics.DrawImage(Bit_one, leftMargin + 10, topMargin + 340, 350, 350)
                     e.Graphics.DrawImage(Bit_two, leftMargin + 350, topMargin + 340, 350, 350)
                 End Using

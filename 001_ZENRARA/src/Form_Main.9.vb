@@ -264,7 +264,7 @@ Partial Public Class Form_Main
         '##############################################################################################
         ' SAVING SIDE VIEW                                                                           ##
         '##############################################################################################
-        MyImage.Save(System.Windows.Forms.Application.StartupPath & "\bin\" & "drawing_ZENRARA.jpg")
+        MyImage.Save(System.Windows.Forms.Application.StartupPath & "/bin/" & "drawing_ZENRARA.jpg")
 
 
         '######################################################################################################################################################################
@@ -383,7 +383,7 @@ Partial Public Class Form_Main
         '##############################################################################################
         ' SAVING TOP VIEW                                                                            ##
         '##############################################################################################
-        MyImage2.Save(System.Windows.Forms.Application.StartupPath & "\bin\" & "drawing_ZENRARA2.jpg")
+        MyImage2.Save(System.Windows.Forms.Application.StartupPath & "/bin/" & "drawing_ZENRARA2.jpg")
     End Sub
 
 #End Region

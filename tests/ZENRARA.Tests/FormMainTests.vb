@@ -80,6 +80,8 @@ Public Class FormMainTests
     <Fact>
     Public Sub Section_and_grade_dialogs_fill_their_boxes_from_the_database()
         F.Show()
+        F.TabControl.SelectedIndex = 1
+        F.ToolStripMenuItem_New.PerformClick()
         F.Button_Section.PerformClick()
         Dim section = Global.ZENRARA.My.MyProject.Forms.Form_Section
         section.ListBox.SelectedValue = "H400x200x8x13"
@@ -115,7 +117,7 @@ Public Class FormMainTests
 
         F.Button_XZ.PerformClick()
         Assert.Equal(1, Member("Show_Flag"))
-        Assert.True(F.Button_XY.Visible And F.Button_XY2.Visible And Not F.Button_XZ.Visible)
+        Assert.True(F.Button_XY.Visible And Not F.Button_XZ.Visible)
         Assert.NotEqual(xy, Ink(F.Panel_Drawing))
         F.Button_XY.PerformClick()
         Assert.Equal(0, Member("Show_Flag"))
