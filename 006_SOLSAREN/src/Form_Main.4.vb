@@ -232,7 +232,8 @@ Partial Public Class Form_Main
 
 
         'Save picture 
-        Bitmap1.Save(Application.StartupPath & "\bin\drawing_SOLSAREN.jpg")
+        ' The path takes a slash: GDI+ gets it as it is, which MONO_IOMAP does not map.
+        Bitmap1.Save(Application.StartupPath & "/bin/drawing_SOLSAREN.jpg")
 
     End Sub
 #End Region

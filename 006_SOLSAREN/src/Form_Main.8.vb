@@ -36,6 +36,10 @@ Partial Public Class Form_Main
         TextBox_WELD4.Text = String.Empty
         CheckBox_OPTSC.Checked = False
         CheckBox_OPTDEFORM.Checked = False
+        ' SM400 leaves the weld grade unlocked, as the designer has it.
+        Button_WeldGrade.Enabled = True
+        TextBox_WELD2.ReadOnly = True
+        TextBox_WELD2.BackColor = Color.White
         Me.Text = "Welded Shear Plate"
         ' Clears what is on the panel; with Drawflag False the figure stays off until Draw is
         ' pressed again.
@@ -186,7 +190,7 @@ Partial Public Class Form_Main
         If Print_Page = 0 Then
             Draw_Bitmap(e.Graphics, 0, 0)
         End If
-        Dim Bit_one As New Bitmap(Application.StartupPath & "\bin\drawing_SOLSAREN.jpg")
+        Dim Bit_one As New Bitmap(Application.StartupPath & "/bin/drawing_SOLSAREN.jpg")
 
         Try
             ' Draws the frame.
