@@ -57,57 +57,35 @@ Partial Public Class Form_Main
             Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
         End If
     End Sub
-    Private Sub ZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ZoomIn.Click
+    ''' <summary>
+    ''' Zoom and pan serve both views: the buttons under the sketch redraw it, the result view's
+    ''' buttons (ZoomIn2, ZoomOut2, ZoomPan2) the coloured result sketch. Zoom and offset are shared.
+    ''' </summary>
+    Private Sub ZoomIn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ZoomIn.Click, Button_ZoomIn2.Click
         'Zoom In
         If FillAllData(TabControl.SelectedIndex) = True Then
-            ' Clears pan mode so a later drag on the panel does not move the figure. Zoom and
-            ' offset are shared with the result panel.
+            ' Clears pan mode so a later drag on the panel does not move the figure.
             Moveflag = False
             Zoom_x *= 1.2
             Zoom_y *= 1.2
-            Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+            If sender Is Button_ZoomIn2 Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10) Else Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
         End If
     End Sub
-    Private Sub ZoomOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Zoomout.Click
+    Private Sub ZoomOut_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Zoomout.Click, Button_ZoomOut2.Click
         'Zoom Out
         If FillAllData(TabControl.SelectedIndex) = True Then
             Moveflag = False
             Zoom_x /= 1.2
             Zoom_y /= 1.2
-            Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+            If sender Is Button_ZoomOut2 Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10) Else Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
         End If
     End Sub
-    Private Sub Button_Pan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Pan.Click
+    Private Sub Button_Pan_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Pan.Click, Button_ZoomPan2.Click
         If FillAllData(TabControl.SelectedIndex) = True Then
             'Moving Figure
             Moveflag = True
             ' The hand cursor marks pan mode. MouseLeave puts back the default cursor.
-            Panel_Drawing.Cursor = Cursors.Hand
-        End If
-    End Sub
-    Private Sub Button_ZoomIn2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ZoomIn2.Click
-        'Zoom In
-        If FillAllData(TabControl.SelectedIndex) = True Then
-            Moveflag = False
-            Zoom_x *= 1.2
-            Zoom_y *= 1.2
-            Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
-        End If
-    End Sub
-    Private Sub Button_ZoomOut2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ZoomOut2.Click
-        'Zoom Out
-        If FillAllData(TabControl.SelectedIndex) = True Then
-            Moveflag = False
-            Zoom_x /= 1.2
-            Zoom_y /= 1.2
-            Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
-        End If
-    End Sub
-    Private Sub Button_ZoomPan2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_ZoomPan2.Click
-        If FillAllData(TabControl.SelectedIndex) = True Then
-            'Moving Figure
-            Moveflag = True
-            Panel_Result.Cursor = Cursors.Hand
+            If sender Is Button_ZoomPan2 Then Panel_Result.Cursor = Cursors.Hand Else Panel_Drawing.Cursor = Cursors.Hand
         End If
     End Sub
     Private Sub Button_Print_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_Print.Click
@@ -134,22 +112,13 @@ Partial Public Class Form_Main
             Ordinate_y = Transform_y
         End If
     End Sub
-    Private Sub Panel_Drawing_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Drawing.MouseMove
+    Private Sub Panel_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Drawing.MouseMove, Panel_Result.MouseMove
         If Moveflag = True Then
             If e.Button = MouseButtons.Left Then
                 ' The offset is the offset at mouse-down plus the total drag so far.
                 Transform_x = Ordinate_x + (e.X - x1)
                 Transform_y = Ordinate_y + (e.Y - y1)
-                Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
-            End If
-        End If
-    End Sub
-    Private Sub Panel_Result_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Panel_Result.MouseMove
-        If Moveflag = True Then
-            If e.Button = MouseButtons.Left Then
-                Transform_x = Ordinate_x + (e.X - x1)
-                Transform_y = Ordinate_y + (e.Y - y1)
-                Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
+                If sender Is Panel_Result Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10) Else Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
             End If
         End If
     End Sub
