@@ -32,25 +32,29 @@ Partial Class Form_Project
         'Label_JobNo
         '
         Me.Label_JobNo.Location = New System.Drawing.Point(12, 15)
-        Me.Label_JobNo.Size = New System.Drawing.Size(80, 13)
+        Me.Label_JobNo.AutoSize = True
+        Me.Label_JobNo.Name = "Label_JobNo"
         Me.Label_JobNo.Text = "Job No."
         '
         'Label_Revise
         '
         Me.Label_Revise.Location = New System.Drawing.Point(12, 41)
-        Me.Label_Revise.Size = New System.Drawing.Size(80, 13)
+        Me.Label_Revise.AutoSize = True
+        Me.Label_Revise.Name = "Label_Revise"
         Me.Label_Revise.Text = "Revision"
         '
         'Label_Engineer
         '
         Me.Label_Engineer.Location = New System.Drawing.Point(12, 67)
-        Me.Label_Engineer.Size = New System.Drawing.Size(80, 13)
+        Me.Label_Engineer.AutoSize = True
+        Me.Label_Engineer.Name = "Label_Engineer"
         Me.Label_Engineer.Text = "Engineer"
         '
         'Label_Check
         '
         Me.Label_Check.Location = New System.Drawing.Point(12, 93)
-        Me.Label_Check.Size = New System.Drawing.Size(80, 13)
+        Me.Label_Check.AutoSize = True
+        Me.Label_Check.Name = "Label_Check"
         Me.Label_Check.Text = "Checked by"
         '
         'TextBox_JobNo
