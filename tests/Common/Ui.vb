@@ -1,11 +1,12 @@
+Imports System.Reflection
 Imports System.Threading
 Imports Xunit
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' What the tests need to use the forms as a user does: run the message loop, and answer the
-''' message boxes and dialogs that a job opens.
+''' What the tests need to use the forms as a user does: run the message loop, answer the message
+''' boxes and dialogs that a job opens, raise events, look at a drawing and at a form's own fields.
 ''' </summary>
 Public Module Ui
 
@@ -19,19 +20,26 @@ Public Module Ui
     End Sub
 
     ''' <summary>
-    ''' Runs a job that may open modal message boxes or dialogs; each is answered with reply as soon
-    ''' as it shows (closed, where reply is None), and the texts they showed are returned in order.
+    ''' Runs a job, answering each modal window it opens as soon as it shows: a message box is
+    ''' answered OK and its text returned (Mono's message box draws its text rather than holding it
+    ''' in a control); a file dialog is given the file name, where there is one; any other dialog is
+    ''' answered OK.
     ''' </summary>
-    Public Function Answering(ByVal job As Action, Optional ByVal reply As DialogResult = DialogResult.None) As List(Of String)
-        Dim shown As New List(Of String)
-        Dim before As New HashSet(Of Form)(Application.OpenForms.Cast(Of Form)())
+    Public Function Answering(ByVal job As Action, Optional ByVal file As String = Nothing) As List(Of String)
+        Dim texts As New List(Of String)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 50}
         AddHandler timer.Tick,
             Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                    If Not before.Contains(f) AndAlso f.Modal Then
-                        shown.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text).Concat({f.Text}).Where(Function(t) t <> "")))
-                        If reply = DialogResult.None Then f.Close() Else f.DialogResult = reply
+                For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(b) b.Modal AndAlso b.DialogResult = DialogResult.None).ToList()
+                    Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                    If text IsNot Nothing Then
+                        texts.Add(text.GetValue(box))
+                        box.DialogResult = DialogResult.OK
+                    ElseIf file IsNot Nothing Then
+                        box.ActiveControl.Text = file
+                        CType(box.AcceptButton, Button).PerformClick()
+                    Else
+                        box.DialogResult = DialogResult.OK
                     End If
                 Next
             End Sub
@@ -39,10 +47,37 @@ Public Module Ui
         Try
             job()
         Finally
-            timer.Stop()
             timer.Dispose()
         End Try
-        Return shown
+        Return texts
+    End Function
+
+    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>A private field of a form, such as its zoom or pan state.</summary>
+    Public Function Member(ByVal form As Form, ByVal name As String) As Object
+        Return form.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form)
+    End Function
+
+    ''' <summary>Calls a private method of a form.</summary>
+    Public Sub Calls(ByVal form As Form, ByVal name As String, ByVal ParamArray args() As Object)
+        form.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, args)
+    End Sub
+
+    ''' <summary>
+    ''' The pixels shown on a drawing panel, above its buttons, that pass the test (by default the
+    ''' dark or coloured ones).
+    ''' </summary>
+    Public Function Ink(ByVal p As Panel, Optional ByVal test As Func(Of Color, Boolean) = Nothing) As Integer
+        If test Is Nothing Then test = Function(c) c.GetBrightness() < 0.5
+        Pump(100)
+        Using b As New Bitmap(p.Width, p.Height - 40), g = Graphics.FromImage(b)
+            g.CopyFromScreen(p.PointToScreen(Point.Empty), Point.Empty, b.Size)
+            Return Enumerable.Range(0, b.Width * b.Height).Count(Function(i) test(b.GetPixel(i Mod b.Width, i \ b.Width)))
+        End Using
     End Function
 
     ''' <summary>A fresh folder for the files that a test writes.</summary>

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 Imports NORROFEN
 
@@ -25,57 +24,10 @@ Public Class FormMainTests
         Pump()
     End Sub
 
-    Private Function Member(ByVal name As String) As Object
-        Return GetType(Form_Main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
-    End Function
-
-    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
-    Private Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>The pixels shown on a drawing panel, above its buttons, that pass the test.</summary>
-    Private Function Ink(ByVal p As Panel, Optional ByVal test As Func(Of Color, Boolean) = Nothing) As Integer
-        If test Is Nothing Then test = Function(c) c.GetBrightness() < 0.5
-        Pump(100)
-        Using b As New Bitmap(p.Width, p.Height - 40), g = Graphics.FromImage(b)
-            g.CopyFromScreen(p.PointToScreen(Point.Empty), Point.Empty, b.Size)
-            Return Enumerable.Range(0, b.Width * b.Height).Count(Function(i) test(b.GetPixel(i Mod b.Width, i \ b.Width)))
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' Runs a job, answering what it opens: a message box is closed and its text returned (Mono's
-    ''' draws its text rather than holding it in a control), a file dialog is given the file name,
-    ''' any other dialog is answered OK.
-    ''' </summary>
-    Private Function Answer(ByVal job As Action, Optional ByVal file As String = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(b) b.Modal AndAlso b.DialogResult = DialogResult.None).ToList()
-                                       Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                                       If text IsNot Nothing Then
-                                           texts.Add(text.GetValue(box))
-                                           box.DialogResult = DialogResult.OK
-                                       ElseIf file IsNot Nothing Then
-                                           box.ActiveControl.Text = file
-                                           CType(box.AcceptButton, Button).PerformClick()
-                                       Else
-                                           box.DialogResult = DialogResult.OK
-                                       End If
-                                   Next
-                               End Sub
-        timer.Start()
-        job()
-        timer.Dispose()
-        Return texts
-    End Function
-
     ''' <summary>Selects the Result tab (the design run) and returns the messages it showed.</summary>
     Private Function Run() As List(Of String)
         F.TabControl.SelectedIndex = 1
-        Return Answer(Sub() F.TabControl.SelectedIndex = 2)
+        Return Answering(Sub() F.TabControl.SelectedIndex = 2)
     End Function
 
     <Fact>
@@ -110,8 +62,8 @@ Public Class FormMainTests
         Example()
         F.Button_Reset.PerformClick()
         Assert.Equal(0, Ink(F.Panel_Drawing))
-        Assert.Contains("Incorrect format - Total Depth of Beam (mm)", Answer(Sub() F.Button_ZoomIn.PerformClick()).Single())
-        Assert.Equal(1, Member("Zoom_x"))
+        Assert.Contains("Incorrect format - Total Depth of Beam (mm)", Answering(Sub() F.Button_ZoomIn.PerformClick()).Single())
+        Assert.Equal(1, Member(F, "Zoom_x"))
 
         F.ToolStripMenuItem_Example.PerformClick()
         F.Button_Draw.PerformClick()
@@ -122,17 +74,17 @@ Public Class FormMainTests
         Assert.NotEqual(six, Ink(F.Panel_Drawing))
 
         F.Button_ZoomIn.PerformClick()
-        Assert.Equal(1.2, Member("Zoom_x"), 6)
+        Assert.Equal(1.2, Member(F, "Zoom_x"), 6)
         F.Button_Zoomout.PerformClick()
-        Assert.Equal(1.0, Member("Zoom_x"), 6)
+        Assert.Equal(1.0, Member(F, "Zoom_x"), 6)
         F.Button_Pan.PerformClick()
         Assert.Equal(Cursors.Hand, F.Panel_Drawing.Cursor)
         Raise(F.Panel_Drawing, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
         Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 130, 90, 0))
-        Assert.Equal({30, -10}, {Member("Transform_x"), Member("Transform_y")})
+        Assert.Equal({30, -10}, {Member(F, "Transform_x"), Member(F, "Transform_y")})
         Raise(F.Panel_Drawing, "OnMouseLeave", EventArgs.Empty)
         Assert.Equal(Cursors.Default, F.Panel_Drawing.Cursor)
-        Assert.False(Member("Moveflag"))
+        Assert.False(Member(F, "Moveflag"))
     End Sub
 
     <Fact>
@@ -146,14 +98,14 @@ Public Class FormMainTests
         Assert.True(Ink(F.Panel_Result, Function(c) c.ToArgb() = Color.Lime.ToArgb()) > 0)
 
         F.Button_ZoomIn2.PerformClick()
-        Assert.Equal(1.2, Member("Zoom_x"), 6)
+        Assert.Equal(1.2, Member(F, "Zoom_x"), 6)
         F.Button_ZoomOut2.PerformClick()
-        Assert.Equal(1.0, Member("Zoom_x"), 6)
+        Assert.Equal(1.0, Member(F, "Zoom_x"), 6)
         F.Button_ZoomPan2.PerformClick()
         Assert.Equal(Cursors.Hand, F.Panel_Result.Cursor)
         Raise(F.Panel_Result, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
-        Assert.Equal(20, Member("Transform_x"))
+        Assert.Equal(20, Member(F, "Transform_x"))
     End Sub
 
     <Fact>
@@ -193,7 +145,7 @@ Public Class FormMainTests
         Example()
         Dim target = Path.Combine(TempFolder(), "plate.norrofen")
         Check_Save = 0
-        Answer(Sub() F.ToolStripMenuItem_SaveAs.PerformClick(), target)
+        Answering(Sub() F.ToolStripMenuItem_SaveAs.PerformClick(), target)
         Assert.Equal(File.ReadAllLines(Path.Combine(Application.StartupPath, "bin", "Example.norrofen")), File.ReadAllLines(target))
         Assert.Equal("Bending Moment End Plate - " & target, F.Text)
 
@@ -205,7 +157,7 @@ Public Class FormMainTests
         F.ToolStripMenuItem_Save.PerformClick()
         F.ToolStripMenuItem_New.PerformClick()
         Project_Engineer = ""
-        Answer(Sub() F.ToolStripMenuItem_Open.PerformClick(), target)
+        Answering(Sub() F.ToolStripMenuItem_Open.PerformClick(), target)
         Assert.Equal(before, boxes.Select(Function(t) t.Text))
         Assert.True(F.CheckBox_OPTDEFORM.Checked)
         Assert.False(F.CheckBox_OPTSC.Checked)
@@ -221,18 +173,18 @@ Public Class FormMainTests
         project.Button_OK.PerformClick()
         Check_Save = 0
         Dim target = Path.Combine(TempFolder(), "keys.norrofen")
-        Answer(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.S)), target)
+        Answering(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.S)), target)
         Assert.Equal({"#TITLE", "End plate for H400x200 beam to column", "J-77"}, File.ReadAllLines(target).Take(3))
 
         Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.N))
         Assert.Equal({"Default Connection", "", "", "2", "2", "SM400", "SM400", "1", "1", ""},
                      {F.TextBox_Title, F.TextBox_Section, F.TextBox_BOLT1, F.TextBox_BOLT3, F.TextBox_BOLT5, F.TextBox_BEAM1, F.TextBox_CLEAT1, F.TextBox_CLEAT2, F.TextBox_FORC1, F.TextBox_FORC3}.Select(Function(t) t.Text))
         Assert.False(F.CheckBox_OPTSC.Checked)
-        Answer(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.O)), target)
+        Answering(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.O)), target)
         Assert.Equal("H400x200x8x13", F.TextBox_Section.Text)
         F.TextBox_Title.Text = "Changed"
         target = Path.ChangeExtension(target, ".2.norrofen")
-        Answer(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.A)), target)
+        Answering(Sub() Raise(F, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.A)), target)
         Assert.Equal("Changed", File.ReadAllLines(target)(1))
 
         Dim form = F
@@ -246,7 +198,7 @@ Public Class FormMainTests
         Run()
         For Each item In {CType(F.ToolStripMenuItem_Export, Object), F.Button_DXF}
             Dim target = Path.Combine(TempFolder(), "plate.dxf")
-            Answer(Sub() item.PerformClick(), target)
+            Answering(Sub() item.PerformClick(), target)
             Dim lines = File.ReadAllLines(target)
             Assert.Contains("ENTITIES", lines)
             Assert.Equal("EOF", lines.Last())
@@ -259,7 +211,7 @@ Public Class FormMainTests
         Run()
         Dim preview As New System.Drawing.Printing.PreviewPrintController()
         F.PrintDocument.PrintController = preview
-        Assert.Empty(Answer(Sub() F.Button_Print.PerformClick()))
+        Assert.Empty(Answering(Sub() F.Button_Print.PerformClick()))
         Assert.NotEmpty(preview.GetPreviewPageInfo())
         Assert.True(File.Exists(Path.Combine(Application.StartupPath, "bin", "drawing_NORROFEN.jpg")))
     End Sub

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 Imports ZENNOREN
 
@@ -26,46 +25,13 @@ Public Class FormMainTests
         Pump()
     End Sub
 
-    Private Function Member(ByVal name As String) As Object
-        Return GetType(Form_Main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
-    End Function
-
-    Private Sub Invoke(ByVal name As String, ByVal ParamArray args As Object())
-        GetType(Form_Main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, args)
-    End Sub
-
-    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
-    Private Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>The dark pixels shown on a drawing panel, above its buttons.</summary>
-    Private Function Ink(ByVal p As Panel) As Integer
-        Pump(100)
-        Using b As New Bitmap(p.Width, p.Height - 40), g = Graphics.FromImage(b)
-            g.CopyFromScreen(p.PointToScreen(Point.Empty), Point.Empty, b.Size)
-            Return Enumerable.Range(0, b.Width * b.Height).Count(Function(i) b.GetPixel(i Mod b.Width, i \ b.Width).GetBrightness() < 0.5)
-        End Using
-    End Function
-
     ''' <summary>
     ''' Selects the Result tab (the design run); returns the texts of the message boxes it showed
     ''' (Mono's message box draws its text rather than holding it in a control) and closes them.
     ''' </summary>
     Private Function Run() As List(Of String)
         F.TabControl.SelectedIndex = 1
-        Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(b) b.Modal AndAlso b.DialogResult = DialogResult.None).ToList()
-                                       texts.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                                       box.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-        timer.Start()
-        F.TabControl.SelectedIndex = 2
-        timer.Dispose()
-        Return texts
+        Return Answering(Sub() F.TabControl.SelectedIndex = 2)
     End Function
 
     Private Function Saved() As String
@@ -144,13 +110,13 @@ Public Class FormMainTests
         Assert.Equal({60.0F, 200.0F}, {Cleat_x, Cleat_y})
 
         F.Button_ZoomIn.PerformClick()
-        Assert.Equal(1.2, Member("Zoom_x"), 6)
+        Assert.Equal(1.2, Member(F, "Zoom_x"), 6)
         F.Button_Zoomout.PerformClick()
-        Assert.Equal(1.0, Member("Zoom_x"), 6)
+        Assert.Equal(1.0, Member(F, "Zoom_x"), 6)
         F.Button_Pan.PerformClick()
         Raise(F.Panel_Drawing, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
         Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 130, 90, 0))
-        Assert.Equal({30, -10}, {Member("Transform_x"), Member("Transform_y")})
+        Assert.Equal({30, -10}, {Member(F, "Transform_x"), Member(F, "Transform_y")})
 
         F.Panel_Drawing.Invalidate()
         Pump()
@@ -172,12 +138,12 @@ Public Class FormMainTests
         Assert.True(Ink(F.Panel_Result) > 0)
 
         F.Button_ZoomIn2.PerformClick()
-        Assert.Equal(1.2, Member("Zoom_x"), 6)
+        Assert.Equal(1.2, Member(F, "Zoom_x"), 6)
         F.Button_ZoomOut2.PerformClick()
         F.Button_ZoomPan2.PerformClick()
         Raise(F.Panel_Result, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
-        Assert.Equal(20, Member("Transform_x"))
+        Assert.Equal(20, Member(F, "Transform_x"))
     End Sub
 
     <Fact>
@@ -233,10 +199,10 @@ Public Class FormMainTests
         Dim shipped = File.ReadAllText(Path.Combine(Application.StartupPath, "bin", "Example.zennoren"))
         Assert.Equal(shipped, Saved())
         F.ToolStripMenuItem_New.PerformClick()
-        Invoke("ReadFile", File_Save)
+        Calls(F, "ReadFile", File_Save)
         Assert.Equal(shipped, Saved())
 
-        Dim shown = Answering(Sub() Invoke("ReadFile", Path.Combine(TempFolder(), "none.zennoren")))
+        Dim shown = Answering(Sub() Calls(F, "ReadFile", Path.Combine(TempFolder(), "none.zennoren")))
         Assert.Single(shown)
     End Sub
 
@@ -244,7 +210,7 @@ Public Class FormMainTests
     Public Sub Export_writes_the_drawn_entities_on_their_layers()
         Example()
         Dim dxf = Path.Combine(TempFolder(), "plate.dxf")
-        Invoke("WriteDXF", dxf, 10, 10)
+        Calls(F, "WriteDXF", dxf, 10, 10)
         Dim lines = File.ReadAllLines(dxf)
         Dim entities As New List(Of String)
         For i = 0 To lines.Length - 4 Step 2
@@ -264,7 +230,7 @@ Public Class FormMainTests
         Run()
         Dim preview As New System.Drawing.Printing.PreviewPrintController()
         F.PrintDocument.PrintController = preview
-        Assert.Empty(Answering(Sub() F.Button_Print.PerformClick(), DialogResult.OK).Where(Function(s) s.Contains("Error")))
+        Assert.Empty(Answering(Sub() F.Button_Print.PerformClick()).Where(Function(s) s.Contains("Error")))
         Assert.NotEmpty(preview.GetPreviewPageInfo())
         Assert.True(File.Exists(Path.Combine(Application.StartupPath, "bin", "drawing_ZENNOREN.jpg")))
     End Sub

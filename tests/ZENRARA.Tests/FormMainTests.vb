@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports Xunit
 Imports ZENRARA
 
@@ -20,46 +19,13 @@ Public Class FormMainTests
         Pump()
     End Sub
 
-    Private Function Member(ByVal name As String) As Object
-        Return GetType(Form_Main).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(F)
-    End Function
-
-    Private Sub Invoke(ByVal name As String, ByVal ParamArray args() As Object)
-        GetType(Form_Main).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F, args)
-    End Sub
-
-    ''' <summary>Raises a control's event as Windows Forms does, through its On... method.</summary>
-    Private Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
-        c.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
-    End Sub
-
-    ''' <summary>The dark or coloured pixels shown on a drawing panel, above its buttons.</summary>
-    Private Function Ink(ByVal p As Panel) As Integer
-        Pump(100)
-        Using b As New Bitmap(p.Width, p.Height - 40), g = Graphics.FromImage(b)
-            g.CopyFromScreen(p.PointToScreen(Point.Empty), Point.Empty, b.Size)
-            Return Enumerable.Range(0, b.Width * b.Height).Count(Function(i) b.GetPixel(i Mod b.Width, i \ b.Width).GetBrightness() < 0.5)
-        End Using
-    End Function
-
     ''' <summary>
     ''' Selects the Result tab (the design run); returns the texts of the message boxes it showed,
     ''' which Mono's message box draws rather than holds in a control, and closes them.
     ''' </summary>
     Private Function Run() As List(Of String)
         F.TabControl.SelectedIndex = 1
-        Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each box In Application.OpenForms.Cast(Of Form)().Where(Function(b) b.Modal AndAlso b.DialogResult = DialogResult.None).ToList()
-                                       texts.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
-                                       box.DialogResult = DialogResult.OK
-                                   Next
-                               End Sub
-        timer.Start()
-        F.TabControl.SelectedIndex = 2
-        timer.Dispose()
-        Return texts
+        Return Answering(Sub() F.TabControl.SelectedIndex = 2)
     End Function
 
     Private Function Saved() As String()
@@ -116,23 +82,23 @@ Public Class FormMainTests
         Assert.True(xy > 0)
 
         F.Button_XZ.PerformClick()
-        Assert.Equal(1, Member("Show_Flag"))
+        Assert.Equal(1, Member(F, "Show_Flag"))
         Assert.True(F.Button_XY.Visible And Not F.Button_XZ.Visible)
         Assert.NotEqual(xy, Ink(F.Panel_Drawing))
         F.Button_XY.PerformClick()
-        Assert.Equal(0, Member("Show_Flag"))
+        Assert.Equal(0, Member(F, "Show_Flag"))
         F.Button_ZoomIn.PerformClick()
-        Assert.Equal(1.2, Member("Zoom_x"), 6)
+        Assert.Equal(1.2, Member(F, "Zoom_x"), 6)
         F.Button_Zoomout.PerformClick()
-        Assert.Equal(1.0, Member("Zoom_x"), 6)
+        Assert.Equal(1.0, Member(F, "Zoom_x"), 6)
 
         F.Button_Pan.PerformClick()
         Assert.Equal(Cursors.Hand, F.Panel_Drawing.Cursor)
         Raise(F.Panel_Drawing, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
         Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 130, 90, 0))
-        Assert.Equal({30, -10}, {Member("Transform_x"), Member("Transform_y")})
+        Assert.Equal({30, -10}, {Member(F, "Transform_x"), Member(F, "Transform_y")})
         Raise(F.Panel_Drawing, "OnMouseLeave", EventArgs.Empty)
-        Assert.False(Member("Moveflag"))
+        Assert.False(Member(F, "Moveflag"))
 
         F.Panel_Drawing.Invalidate()
         Pump()
@@ -157,14 +123,14 @@ Public Class FormMainTests
         Assert.True(Ink(F.Panel_Result) > 0)
 
         F.Button_XZ2.PerformClick()
-        Assert.Equal(1, Member("Show_Flag"))
+        Assert.Equal(1, Member(F, "Show_Flag"))
         F.Button_ZoomIn2.PerformClick()
         F.Button_ZoomOut2.PerformClick()
-        Assert.Equal(1.0, Member("Zoom_x"), 6)
+        Assert.Equal(1.0, Member(F, "Zoom_x"), 6)
         F.Button_ZoomPan2.PerformClick()
         Raise(F.Panel_Result, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
-        Assert.Equal(20, Member("Transform_x"))
+        Assert.Equal(20, Member(F, "Transform_x"))
         F.Button_XY2.PerformClick()
     End Sub
 
@@ -213,7 +179,7 @@ Public Class FormMainTests
         Assert.Equal("Changed", File.ReadAllLines(File_Save)(1))
 
         Dim dxf = Path.Combine(TempFolder(), "cleat.dxf")
-        Invoke("WriteDXF", dxf, 10, 10)
+        Calls(F, "WriteDXF", dxf, 10, 10)
         Dim lines = File.ReadAllLines(dxf)
         Assert.Equal({"0", "SECTION"}, lines.Take(2))
         Assert.Equal("EOF", lines.Last())
@@ -239,7 +205,7 @@ Public Class FormMainTests
         Saved()
         F.ToolStripMenuItem_New.PerformClick()
         F.CheckBox_OPTDEFORM.Checked = False
-        Invoke("ReadFile", File_Save)
+        Calls(F, "ReadFile", File_Save)
         Assert.Equal(before, boxes.Select(Function(t) t.Text))
         Assert.True(F.CheckBox_OPTDEFORM.Checked)
         Assert.False(F.CheckBox_OPTSC.Checked)
@@ -252,7 +218,7 @@ Public Class FormMainTests
         Run()
         Dim preview As New System.Drawing.Printing.PreviewPrintController()
         F.PrintDocument.PrintController = preview
-        Assert.Empty(Answering(Sub() F.Button_Print.PerformClick(), DialogResult.OK).Where(Function(s) s.Contains("Error")))
+        Assert.Empty(Answering(Sub() F.Button_Print.PerformClick()).Where(Function(s) s.Contains("Error")))
         Assert.NotEmpty(preview.GetPreviewPageInfo())
         Assert.True(File.Exists(Path.Combine(Application.StartupPath, "bin", "drawing_ZENRARA2.jpg")))
     End Sub
