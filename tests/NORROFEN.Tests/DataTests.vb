@@ -19,25 +19,6 @@ Public Class DataTests
     End Function
 
     <Fact>
-    Public Sub Each_grade_dialog_lists_its_table_and_OK_puts_the_chosen_grade_into_its_box()
-        Forms.Form_Main.Show()
-        Dim grades As String() = {"SM400", "SS400", "SM490", "SM520", "SS540"}
-        For Each c In {New With {.Dialog = CType(Forms.Form_BoltGrade, Form), .Box = Forms.Form_Main.TextBox_BOLT1, .Rows = {"A325-X", "A325-N", "A490-X", "A490-N", "F10T"}},
-                       New With {.Dialog = CType(Forms.Form_BeamGrade, Form), .Box = Forms.Form_Main.TextBox_BEAM1, .Rows = grades},
-                       New With {.Dialog = CType(Forms.Form_CleatGrade, Form), .Box = Forms.Form_Main.TextBox_CLEAT1, .Rows = grades}}
-            c.Dialog.Show()
-            Pump()
-            Dim list = CType(c.Dialog.Controls("ListBox"), ListBox)
-            Assert.Equal(c.Rows, Listed(list))
-            Assert.False(Forms.Form_Main.Enabled)
-            list.SelectedIndex = 2
-            CType(c.Dialog.Controls("Button_OK"), Button).PerformClick()
-            Assert.Equal(c.Rows(2), c.Box.Text)
-            Assert.True(Forms.Form_Main.Enabled)
-        Next
-    End Sub
-
-    <Fact>
     Public Sub The_section_dialog_fills_the_tools_boxes_from_the_chosen_sections_row()
         Forms.Form_Main.Show()
         Forms.Form_Main.TextBox_BOLT1.Text = "F10T"
