@@ -305,16 +305,17 @@ Partial Public Class Form_Main
     End Function
 
     ''' <summary>
-    ''' Returns True only when the six values the drawing needs are numeric: depth, flange
-    ''' thickness, fillet radius and the three distances. Depth, flange thickness and the distances
-    ''' must be above zero, while the fillet radius may be 0. The other fields are not consulted, so
-    ''' drawing can happen before full validation passes.
+    ''' Returns True only when the eight values the drawing needs are numeric: depth, flange
+    ''' thickness, fillet radius, the three distances, the plate thickness and the weld size. Depth,
+    ''' flange thickness and the distances must be above zero, while the fillet radius may be 0. The
+    ''' other fields are not consulted, so drawing can happen before full validation passes.
     ''' </summary>
     Public Function CanDraw() As Boolean
         Dim Flag As Boolean = False
 
         If IsNumeric(TextBox_BEAM2.Text) And IsNumeric(TextBox_BEAM4.Text) And IsNumeric(TextBox_BEAM6.Text) _
-        And IsNumeric(TextBox_DIST1.Text) And IsNumeric(TextBox_DIST2.Text) And IsNumeric(TextBox_DIST3.Text) Then
+        And IsNumeric(TextBox_DIST1.Text) And IsNumeric(TextBox_DIST2.Text) And IsNumeric(TextBox_DIST3.Text) _
+        And IsNumeric(TextBox_CLEAT3.Text) And IsNumeric(TextBox_WELD4.Text) Then
             ' This check sits inside the IsNumeric test rather than being joined to it, because
             ' VB's And evaluates both sides. Merged into one condition, CDbl would still run on
             ' non-numeric text and throw InvalidCastException.

@@ -277,4 +277,13 @@ Public Class FormMainTests
         F.TextBox_BEAM4.Text = "abc"
         Assert.False(F.CanDraw())
     End Sub
+
+    <Fact>
+    Public Sub Emptying_Weld_Size_on_a_drawn_design_stops_the_drawing_and_the_Result_tab_names_the_box()
+        Example()
+        F.TextBox_WELD4.Text = ""
+        Raise(F.TextBox_WELD4, "OnLeave", EventArgs.Empty)
+        Assert.False(F.CanDraw())
+        Assert.Contains("Incorrect format - Weld Size (mm)", Run().Single())
+    End Sub
 End Class
