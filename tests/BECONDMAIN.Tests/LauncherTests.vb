@@ -3,22 +3,6 @@ Imports BECOND_MAIN
 
 Public Class LauncherTests
 
-    ''' <summary>The command lines of the processes now running that name the given program.</summary>
-    Private Shared Function Running(ByVal program As String) As List(Of Integer)
-        Dim found As New List(Of Integer)
-        For Each folder In IO.Directory.GetDirectories("/proc")
-            Dim pid As Integer
-            If Integer.TryParse(IO.Path.GetFileName(folder), pid) Then
-                Try
-                    If IO.File.ReadAllText(folder & "/cmdline").Contains(program) Then found.Add(pid)
-                Catch ex As IO.IOException
-                Catch ex As UnauthorizedAccessException
-                End Try
-            End If
-        Next
-        Return found
-    End Function
-
     <Fact>
     Public Sub A_button_starts_the_tool_of_its_name_from_the_launchers_folder()
         Dim launcher As New Form_BECOND

@@ -80,6 +80,51 @@ Public Module Ui
         End Using
     End Function
 
+    ''' <summary>The ids of the processes now running whose command line names the given text.</summary>
+    Public Function Running(ByVal text As String) As List(Of Integer)
+        Dim found As New List(Of Integer)
+        For Each folder In IO.Directory.GetDirectories("/proc")
+            Dim pid As Integer
+            If Integer.TryParse(IO.Path.GetFileName(folder), pid) Then
+                Try
+                    If IO.File.ReadAllText(folder & "/cmdline").Contains(text) Then found.Add(pid)
+                Catch ex As IO.IOException
+                Catch ex As UnauthorizedAccessException
+                End Try
+            End If
+        Next
+        Return found
+    End Function
+
+    ''' <summary>
+    ''' Runs a job that opens a document and waits for a viewer whose command line names it (not
+    ''' xdg-open, which starts the viewer). Then ends what the job started, by the processes' ids,
+    ''' and returns whether a viewer came up.
+    ''' </summary>
+    Public Function Opens(ByVal document As String, ByVal job As Action) As Boolean
+        Dim before = Running(document)
+        job()
+        Dim started As New List(Of Integer)
+        Dim viewer As Boolean
+        For i = 1 To 200
+            started = Running(document).Except(before).ToList()
+            viewer = started.Except(Running("xdg-open")).Any()
+            If viewer Then Exit For
+            Thread.Sleep(50)
+        Next
+        ' The tools' stand-in for Process hides the framework's by name, so this one is reached
+        ' by reflection.
+        Dim framework = Type.GetType("System.Diagnostics.Process, System")
+        For Each pid In started
+            Try
+                framework.GetMethod("GetProcessById", {GetType(Integer)}).Invoke(Nothing, {pid}).Kill()
+            Catch ex As TargetInvocationException
+                ' It ended on its own, as xdg-open does once its viewer ends.
+            End Try
+        Next
+        Return viewer
+    End Function
+
     ''' <summary>A fresh folder for the files that a test writes.</summary>
     Public Function TempFolder() As String
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "becond-tests-" & Guid.NewGuid().ToString("N"))

@@ -217,8 +217,11 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub Help_Example_and_About()
+    Public Sub Help_Content_Example_and_About()
         F.Show()
+        ' Help Content opens Help.chm in a viewer, and the tool stays open.
+        Assert.True(Opens("Help.chm", Sub() F.ToolStripMenuItem_Help.PerformClick()))
+        Assert.True(F.Visible)
         F.ToolStripMenuItem_Example.PerformClick()
         Assert.Equal({"End plate for H400x200 beam to column", "H400x200x8x13", "155"}, {F.TextBox_Title.Text, F.TextBox_Section.Text, F.TextBox_FORC2.Text})
 

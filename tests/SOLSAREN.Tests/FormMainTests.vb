@@ -227,8 +227,11 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub Help_About_shows_the_program()
+    Public Sub Help_Content_opens_the_viewer_and_About_shows_the_program()
         F.Show()
+        ' Help Content opens Help.chm in a viewer, and the tool stays open.
+        Assert.True(Opens("Help.chm", Sub() F.ToolStripMenuItem_Help.PerformClick()))
+        Assert.True(F.Visible)
         F.ToolStripMenuItem_About.PerformClick()
         Pump()
         Assert.True(Global.SOLSAREN.My.MyProject.Forms.Form_About.Visible)

@@ -236,8 +236,11 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub Help_Example_fills_the_boxes_and_About_shows_the_program()
+    Public Sub Help_Content_opens_the_viewer_Example_fills_the_boxes_and_About_shows_the_program()
         Example()
+        ' Help Content opens Help.chm in a viewer, and the tool stays open.
+        Assert.True(Opens("Help.chm", Sub() F.ToolStripMenuItem_Help.PerformClick()))
+        Assert.True(F.Visible)
         Assert.Equal({"H300x150x6.5x9", "FILLET", "2", "J-2077"}, {F.TextBox_Section.Text, F.TextBox_WELD1.Text, F.TextBox_WELD3.Text, Project_JobNo})
         F.ToolStripMenuItem_About.PerformClick()
         Pump()

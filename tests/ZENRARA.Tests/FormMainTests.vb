@@ -224,8 +224,11 @@ Public Class FormMainTests
     End Sub
 
     <Fact>
-    Public Sub Help_Example_and_About()
+    Public Sub Help_Content_Example_and_About()
         Example()
+        ' Help Content opens Help.chm in a viewer, and the tool stays open.
+        Assert.True(Opens("Help.chm", Sub() F.ToolStripMenuItem_Help.PerformClick()))
+        Assert.True(F.Visible)
         Assert.Equal({"H400x200x8x13", "4", "4"}, {F.TextBox_Section.Text, F.TextBox_BOLT2.Text, F.TextBox_SUPP1.Text})
         F.ToolStripMenuItem_About.PerformClick()
         Pump()
