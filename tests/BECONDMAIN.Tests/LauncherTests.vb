@@ -7,18 +7,7 @@ Public Class LauncherTests
     Public Sub A_button_starts_the_tool_of_its_name_from_the_launchers_folder()
         Dim launcher As New Form_BECOND
         launcher.Show()
-        Dim before = Running(Application.StartupPath & "/FENRATRO.exe")
-        launcher.Button_FENRATRO.PerformClick()
-        Dim started As List(Of Integer) = Nothing
-        For i = 1 To 100
-            started = Running("FENRATRO.exe").Except(before).ToList()
-            If started.Count > 0 Then Exit For
-            Threading.Thread.Sleep(50)
-        Next
-        Assert.NotEmpty(started)
-        For Each pid In started
-            Process.GetProcessById(pid).Kill()
-        Next
+        Assert.True(Opens("FENRATRO.exe", Sub() launcher.Button_FENRATRO.PerformClick()))
         launcher.Close()
     End Sub
 

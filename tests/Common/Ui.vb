@@ -97,17 +97,17 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' Runs a job that opens a document and waits for a viewer whose command line names it (not
-    ''' xdg-open, which starts the viewer). Then ends what the job started, by the processes' ids,
-    ''' and returns whether a viewer came up.
+    ''' Runs a job that starts a program or opens a document and waits for a process whose command
+    ''' line names it (not xdg-open, which only starts a document's viewer). Then ends what the job
+    ''' started, by the processes' ids, and returns whether such a process came up.
     ''' </summary>
-    Public Function Opens(ByVal document As String, ByVal job As Action) As Boolean
-        Dim before = Running(document)
+    Public Function Opens(ByVal file As String, ByVal job As Action) As Boolean
+        Dim before = Running(file)
         job()
         Dim started As New List(Of Integer)
         Dim viewer As Boolean
-        For i = 1 To 200
-            started = Running(document).Except(before).ToList()
+        For i = 1 To 100
+            started = Running(file).Except(before).ToList()
             viewer = started.Except(Running("xdg-open")).Any()
             If viewer Then Exit For
             Thread.Sleep(50)
