@@ -193,8 +193,9 @@ Partial Public Class Form_Main
 	''' removing or reordering a line shifts every later field.
 	''' </summary>
 	Private Sub ReadFile(ByVal FileName As System.String)
+		Dim sr As StreamReader = Nothing
 		Try
-			Dim sr As New StreamReader(FileName)
+			sr = New StreamReader(FileName)
 			' The first line is read into path and never used. After that, path only serves to
 			' skip lines.
 			Dim path As String = sr.ReadLine() 'first line, path name
@@ -268,6 +269,7 @@ Partial Public Class Form_Main
 			End If
 
 		Catch ex As Exception
+			If sr IsNot Nothing Then sr.Close()
 			MessageBox.Show("Error on ReadFile : " & ex.Message)
 		End Try
 	End Sub
