@@ -17,7 +17,7 @@ Partial Public Class Form_Main
 
         Dim Sz As SizeF
 
-        Dim g As System.Drawing.Graphics
+        Dim g As System.Drawing.Graphics = Nothing
         Dim DXF_CellText As String
         Dim DXF_CellValues() As String
         Dim DXF_DrawFile As System.IO.StreamWriter
@@ -129,8 +129,8 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 40, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 40, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 40 - 2, 0)
             Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            ' Unlike its line above, this label's x includes Dist_Post.
-            Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post + Cleat_x - Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            ' Like its line above, this label's x is measured from the post face.
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
             'Dist. between Bolts (x direction)
             ix = 1
             ' One dimension per gap between bolt lines, so n lines give n - 1 labels. A single
@@ -305,6 +305,8 @@ Partial Public Class Form_Main
             ' Conversion, drawing and file errors all end up here. The user sees only the
             ' exception message, and the caller is not told the export failed.
             MessageBox.Show("Error on WriteDXF : " & ex.Message)
+        Finally
+            If g IsNot Nothing Then g.Dispose()
         End Try
     End Sub
 
