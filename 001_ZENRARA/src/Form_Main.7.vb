@@ -49,6 +49,7 @@ Partial Public Class Form_Main
         Dim DashPen As Pen
         DashPen = New Pen(Color.Black, 1)
         DashPen.DashStyle = Drawing2D.DashStyle.Dash
+        Dim LabelFont As New Font("Courier New", 8)
 
         ' The cleat width spans the end gap Dis1, both edge distances and the pitches between
         ' columns. For example, Dis1=10, Dis2=40 and Dis3=70 with 2 columns give 10+70+80 = 160,
@@ -123,14 +124,14 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1, Beam_y2 + 40, Beam_x + Beam_y + Dis1 - 2, Beam_y2 + 40 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1, Beam_y2 + 40, Beam_x + Beam_y + Dis1 - 2, Beam_y2 + 40 - 2)
             '繪製距離 dis1
-            MyGraphics.DrawString(TextBox_DIST1.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 / 2 - 8, Beam_y2 + 25)
+            MyGraphics.DrawString(TextBox_DIST1.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 / 2 - 8, Beam_y2 + 25)
 
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + Dis2, Beam_y2 + 40)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + 2, Beam_y2 + 40 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + 2, Beam_y2 + 40 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1 + Dis2, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + Dis2 - 2, Beam_y2 + 40 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1 + Dis2, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + Dis2 - 2, Beam_y2 + 40 - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 + Dis2 / 2 - 8, Beam_y2 + 25)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 + Dis2 / 2 - 8, Beam_y2 + 25)
 
 
             ' This marks the far edge distance, measured back Dis2 from the cleat end.
@@ -139,7 +140,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x - Dis2, Beam_y2 + 40, Beam_x + Beam_y + Cleat_x - Dis2 + 2, Beam_y2 + 40 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x, Beam_y2 + 40, Beam_x + Beam_y + Cleat_x - 2, Beam_y2 + 40 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x, Beam_y2 + 40, Beam_x + Beam_y + Cleat_x - 2, Beam_y2 + 40 - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x - Dis2 / 2 - 8, Beam_y2 + 25)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x - Dis2 / 2 - 8, Beam_y2 + 25)
 
             ' There is one pitch dimension per gap between columns, so with a single column the
             ' loop does not run.
@@ -151,7 +152,7 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Dis1 + Dis2 + Gap * Dis3, Beam_y2 + 40, Beam_x + Beam_y + Dis1 + Dis2 + Gap * Dis3 - 2, Beam_y2 + 40 - 2)
                 ' This label prints the converted Dis3, so culture formatting applies and "070"
                 ' shows as 70. The DIST1 and DIST2 labels repeat the box text unchanged.
-                MyGraphics.DrawString(Dis3, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 + Dis2 + (Gap - 1) * Dis3 + Dis3 / 2 - 8, Beam_y2 + 25)
+                MyGraphics.DrawString(Dis3, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Dis1 + Dis2 + (Gap - 1) * Dis3 + Dis3 / 2 - 8, Beam_y2 + 25)
             Next Gap
             '繪製螺栓距離dis2
 
@@ -162,7 +163,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y, Beam_y2 + 50 + Beam_height + 20, Beam_x + Beam_y + 2, Beam_y2 + 50 + Beam_height + 20 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x, Beam_y2 + 50 + Beam_height + 20, Beam_x + Beam_y + Cleat_x - 2, Beam_y2 + 50 + Beam_height + 20 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x, Beam_y2 + 50 + Beam_height + 20, Beam_x + Beam_y + Cleat_x - 2, Beam_y2 + 50 + Beam_height + 20 - 2)
-            MyGraphics.DrawString(Cleat_x, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x / 2 - 8, Beam_y2 + 50 + Beam_height + 5)
+            MyGraphics.DrawString(Cleat_x, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x / 2 - 8, Beam_y2 + 50 + Beam_height + 5)
             '繪製cleat寬度
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 15 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
@@ -171,14 +172,14 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2, Beam_x + Beam_y + Cleat_x + 15 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 - 2)
             ' TextBox_DIST2.Text / 2 converts the text to Double before dividing, and CInt rounds
             ' half to even, so "45" gives 22.5 and then 22. This only moves the label.
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + CInt(TextBox_DIST2.Text / 2) - 8)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + CInt(TextBox_DIST2.Text / 2) - 8)
 
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - Dis2, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - Dis2, Beam_x + Beam_y + Cleat_x + 15 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - Dis2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - Dis2, Beam_x + Beam_y + Cleat_x + 15 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - Dis2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 15 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 15 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
 
             ' There is one pitch per gap between rows, and none with a single row.
             For Gap As Integer = 1 To Bolt_y - 1
@@ -187,7 +188,7 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3, Beam_x + Beam_y + Cleat_x + 15 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + 2)
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + Gap * Dis3, Beam_x + Beam_y + Cleat_x + 15 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + Gap * Dis3 - 2)
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + Gap * Dis3, Beam_x + Beam_y + Cleat_x + 15 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + Gap * Dis3 - 2)
-                MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + CInt(TextBox_DIST3.Text / 2) - 8)
+                MyGraphics.DrawString(TextBox_DIST3.Text, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 20, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + CInt(TextBox_DIST3.Text / 2) - 8)
             Next Gap
             '繪製螺栓間距dis3
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y)
@@ -195,7 +196,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 40 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 40 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 40 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
-            MyGraphics.DrawString(Cleat_y, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 45, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y / 2 - 8)
+            MyGraphics.DrawString(Cleat_y, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_y + Cleat_x + 45, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y / 2 - 8)
             '繪製cleat高度
         End If
 
@@ -243,14 +244,14 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, Beam_x, Beam_y2 + 40, Beam_x + 2, Beam_y2 + 40 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width, Beam_y2 + 40, Beam_x + Beam_width - 2, Beam_y2 + 40 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width, Beam_y2 + 40, Beam_x + Beam_width - 2, Beam_y2 + 40 + 2)
-            MyGraphics.DrawString(Beam_width, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_width / 2 - 8, Beam_y2 + 25)
+            MyGraphics.DrawString(Beam_width, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_width / 2 - 8, Beam_y2 + 25)
 
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 40, Beam_y2 + 50, Beam_x + Beam_width + 40, Beam_y2 + Beam_height + 50)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 40, Beam_y2 + 50, Beam_x + Beam_width + 40 + 2, Beam_y2 + 50 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 40, Beam_y2 + 50, Beam_x + Beam_width + 40 - 2, Beam_y2 + 50 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 40, Beam_y2 + Beam_height + 50, Beam_x + Beam_width + 40 + 2, Beam_y2 + Beam_height + 50 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 40, Beam_y2 + Beam_height + 50, Beam_x + Beam_width + 40 - 2, Beam_y2 + Beam_height + 50 - 2)
-            MyGraphics.DrawString(Beam_height, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_width + 50, Beam_y2 + Beam_height / 2 + 50 - 6)
+            MyGraphics.DrawString(Beam_height, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_width + 50, Beam_y2 + Beam_height / 2 + 50 - 6)
 
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_width + 10 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
@@ -260,10 +261,10 @@ Partial Public Class Form_Main
 
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2, Beam_x + Beam_width + 10 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2, Beam_x + Beam_width + 10 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 - 2)
-            MyGraphics.DrawString(Dis2, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 / 2 - 6)
+            MyGraphics.DrawString(Dis2, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 / 2 - 6)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2, Beam_x + Beam_width + 10 + 2, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2, Beam_x + Beam_width + 10 - 2, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2 + 2)
-            MyGraphics.DrawString(Dis2, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2 / 2 - 6)
+            MyGraphics.DrawString(Dis2, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height + Cleat_y) / 2 - Dis2 / 2 - 6)
 
             ' With Bolt_y=1 only the two edge distances are marked.
             For Gap As Integer = 1 To Bolt_y - 1
@@ -271,9 +272,11 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3, Beam_x + Beam_width + 10 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + 2)
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap) * Dis3, Beam_x + Beam_width + 10 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap) * Dis3 - 2)
                 MyGraphics.DrawLine(BPenLine, Beam_x + Beam_width + 10, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap) * Dis3, Beam_x + Beam_width + 10 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap) * Dis3 - 2)
-                MyGraphics.DrawString(Dis3, New Font("Courier New", 8), Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + Dis3 / 2 - 6)
+                MyGraphics.DrawString(Dis3, LabelFont, Brushes.MidnightBlue, Beam_x + Beam_width + 15, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Dis2 + (Gap - 1) * Dis3 + Dis3 / 2 - 6)
             Next
         End If
+        DashPen.Dispose()
+        LabelFont.Dispose()
         '預覽一二道樑 
     End Sub
 
