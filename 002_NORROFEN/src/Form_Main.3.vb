@@ -275,8 +275,9 @@ Partial Public Class Form_Main
     ''' wrong box.
     ''' </summary>
     Private Sub ReadFile(ByVal FileName As String)
+        Dim objReader As System.IO.StreamReader = Nothing
         Try
-            Dim objReader As New System.IO.StreamReader(FileName)
+            objReader = New System.IO.StreamReader(FileName)
             ' Skips the first line of the file.
             objReader.ReadLine()
             ' Read Project Information
@@ -350,7 +351,8 @@ Partial Public Class Form_Main
             ' Skips one more line after the two option flags.
             objReader.ReadLine()
 
-            ' The reader is closed before drawing. An exception before this point skips the Close.
+            ' The reader is closed before drawing. An exception before this point leaves the Close
+            ' to the Finally.
             objReader.Close()
 
             ' Loading never runs the validators. Values that are not valid still fill the boxes,
@@ -360,6 +362,8 @@ Partial Public Class Form_Main
             End If
         Catch e As Exception
             MessageBox.Show("Error on ReadFile : " & e.Message)
+        Finally
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
     End Sub
 End Class
