@@ -125,6 +125,7 @@ Partial Public Class Form_Main
             My_String_Size = My_Graphics.MeasureString(Cleat_y, New Font("Courier New", 8))
             ' Text
             DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 45, yPos + 50 + (BEAM2) / 2 - My_String_Size.Height / 4, 0, New Font("Courier New", 8).Size, Cleat_y)
+            My_Graphics.Dispose()
 
             ' Section order is fixed: the block section is written before the body, and each
             ' header and footer wraps its own accumulated text.
@@ -181,6 +182,7 @@ Partial Public Class Form_Main
 
         Dim BPen_Dash As System.Drawing.Pen = New System.Drawing.Pen(System.Drawing.Color.Black, 1)
         BPen_Dash.DashStyle = System.Drawing.Drawing2D.DashStyle.Dash
+        Dim Label_Font As New Font("Courier New", 8)
 
         Cleat_x = CLEAT3
         Cleat_y = (BOLT2 - 1) * DIST3 + 2 * DIST2
@@ -223,7 +225,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, x1 + Delta_x + Cleat_x + 15 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 - 2)
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, x1 + Delta_x + Cleat_x + 15 + 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 - 2)
         ' Text
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + CInt(TextBox_DIST2.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_Font, Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + CInt(TextBox_DIST2.Text / 2) - 8)
 
         ' Line
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - DIST2, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y)
@@ -234,7 +236,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y, x1 + Delta_x + Cleat_x + 15 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y, x1 + Delta_x + Cleat_x + 15 + 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - 2)
         ' Text
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_Font, Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
 
         Dim i As Integer = 1
         While i < CInt(TextBox_BOLT2.Text)
@@ -247,20 +249,22 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3, x1 + Delta_x + Cleat_x + 15 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3 - 2)
             MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 15, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3, x1 + Delta_x + Cleat_x + 15 + 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3 - 2)
             ' Text
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i - 1) * DIST3 + CInt(TextBox_DIST3.Text / 2) - 8)
+            MyGraphics.DrawString(TextBox_DIST3.Text, Label_Font, Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 20, y1 + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i - 1) * DIST3 + CInt(TextBox_DIST3.Text / 2) - 8)
             i = i + 1
         End While
 
         ' Line
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y)
         ' Arrow
-        MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + CInt((BEAM2 - Cleat_y) / 2), x1 + Delta_x + Cleat_x + 40 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + 2)
+        MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2, x1 + Delta_x + Cleat_x + 40 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + 2)
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2, x1 + Delta_x + Cleat_x + 40 + 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + 2)
         ' Arrow
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y, x1 + Delta_x + Cleat_x + 40 - 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, x1 + Delta_x + Cleat_x + 40, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y, x1 + Delta_x + Cleat_x + 40 + 2, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y - 2)
         ' Text
-        MyGraphics.DrawString(Cleat_y, New Font("Courier New", 8), Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 45, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y / 2 - 8)
+        MyGraphics.DrawString(Cleat_y, Label_Font, Brushes.MidnightBlue, x1 + Delta_x + Cleat_x + 45, y1 + 50 + (BEAM2 - Cleat_y) / 2 + Cleat_y / 2 - 8)
+        Label_Font.Dispose()
+        BPen_Dash.Dispose()
 
     End Sub
 
