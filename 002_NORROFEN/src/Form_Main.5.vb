@@ -18,6 +18,7 @@ Partial Public Class Form_Main
         Dim BPenDash As Pen
         Dim OffSet_x As Single
         Dim drawingImage As Image
+        Dim LabelFont As Font
         Dim DistOfVerticalWelds As Single
 
         Beam_x1 = xPos
@@ -41,6 +42,7 @@ Partial Public Class Form_Main
         drawingImage = New Bitmap(Panel_Drawing.Width, Panel_Drawing.Height, MyGraphics)
         BPenDash = New Pen(Color.Black, 1)
         BPenDash.DashStyle = DashStyle.Dash
+        LabelFont = New Font("Courier New", 8)
 
         Cleat_x = Cleat_Width
         ' Cleat height spans every bolt gap plus an edge distance at each end, e.g. 3 bolts,
@@ -75,7 +77,7 @@ Partial Public Class Form_Main
                 ' With diameter 20 it runs from centre - 5 to centre + 5.
                 MyGraphics.FillRectangle(Brushes.Red, beam_x1 + Beam_x2 + Cleat_x, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (a - 1) * BoltSpace - Bolt_Diameter / 4, 7, Bolt_Diameter / 2)
             Next
-        ElseIf TextBox_RESULT6.Text >= 0.5 Or TextBox_RESULT1.Text > 0.5 Or TextBox_Result9.Text >= 0.5 Then
+        ElseIf TextBox_RESULT6.Text >= 0.5 Or TextBox_RESULT1.Text >= 0.5 Or TextBox_Result9.Text >= 0.5 Then
             For a = 1 To Bolt_N
                 MyGraphics.FillRectangle(Brushes.Yellow, beam_x1 + Beam_x2 + Cleat_x, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (a - 1) * BoltSpace - Bolt_Diameter / 4, 7, Bolt_Diameter / 2)
             Next
@@ -117,7 +119,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace, beam_x1 + Beam_x2 + Cleat_x + 15 - 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace - 2)
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace, beam_x1 + Beam_x2 + Cleat_x + 15 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace - 2)
         ' The label is lifted 8 so the 8-point text sits roughly centred on the midpoint.
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace / 2 - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace / 2 - 8)
 
         ' The bottom edge distance mirrors the top one and shows the same DIST2 text.
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - first_holespace, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y)
@@ -125,7 +127,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - first_holespace, beam_x1 + Beam_x2 + Cleat_x + 15 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - first_holespace + 2)
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y, beam_x1 + Beam_x2 + Cleat_x + 15 - 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y, beam_x1 + Beam_x2 + Cleat_x + 15 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - first_holespace / 2 - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - first_holespace / 2 - 8)
 
         k = 1
         ' Runs Bolt_N - 1 times, once per gap between bolts. One bolt or fewer draws no spacing
@@ -136,7 +138,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (k - 1) * BoltSpace, beam_x1 + Beam_x2 + Cleat_x + 15 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (k - 1) * BoltSpace + 2)
             MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + k * BoltSpace, beam_x1 + Beam_x2 + Cleat_x + 15 - 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + k * BoltSpace - 2)
             MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 15, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + k * BoltSpace, beam_x1 + Beam_x2 + Cleat_x + 15 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + k * BoltSpace - 2)
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (k - 1) * BoltSpace + BoltSpace / 2 - 8)
+            MyGraphics.DrawString(TextBox_DIST3.Text, LabelFont, Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 20, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + first_holespace + (k - 1) * BoltSpace + BoltSpace / 2 - 8)
             k = k + 1
         Loop
 
@@ -147,7 +149,11 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 40, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y, beam_x1 + Beam_x2 + Cleat_x + 40 - 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, beam_x1 + Beam_x2 + Cleat_x + 40, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y, beam_x1 + Beam_x2 + Cleat_x + 40 + 2, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y - 2)
         ' Shows the computed height rather than any entered value.
-        MyGraphics.DrawString(CStr(cleat_y), New Font("Courier New", 8), Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 45, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y / 2 - 8)
+        MyGraphics.DrawString(CStr(cleat_y), LabelFont, Brushes.MidnightBlue, beam_x1 + Beam_x2 + Cleat_x + 45, beam_y1 + 50 + (Beam_Hight - cleat_y) / 2 + cleat_y / 2 - 8)
+
+        LabelFont.Dispose()
+        BPenDash.Dispose()
+        drawingImage.Dispose()
     End Sub
 
 End Class
