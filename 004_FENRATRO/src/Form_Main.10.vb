@@ -303,8 +303,11 @@ Partial Public Class Form_Main
         PrintDialog.Document = PrintDocument
         If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FiletoPrint = New IO.StreamReader(Application.StartupPath & "\bin\FENRATRO.out")
-            PrintDocument.Print()
-            FiletoPrint.Close()
+            Try
+                PrintDocument.Print()
+            Finally
+                FiletoPrint.Close()
+            End Try
         End If
     End Sub
     Private Sub Button_DXF_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button_DXF.Click
@@ -535,6 +538,14 @@ Partial Public Class Form_Main
 
         Catch Excpt As Exception
             MessageBox.Show("Error on PrintPage : " & Excpt.Message)
+        Finally
+            Bit_one.Dispose()
+            Bit_two.Dispose()
+            TitleFont.Dispose()
+            TitleFont2.Dispose()
+            TitleFont3.Dispose()
+            HeadFont.Dispose()
+            Document.Dispose()
         End Try
 
     End Sub
