@@ -30,7 +30,7 @@ Partial Public Class Form_Main
     ''' keep the values already read.
     ''' </summary>
     Private Sub ReadFile(ByVal FileName As String)
-        Dim SR As StreamReader
+        Dim SR As StreamReader = Nothing
         Dim TempString As String
         Dim TempBool As Boolean
 
@@ -106,6 +106,8 @@ Partial Public Class Form_Main
             If TempBool = True Then Call Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
         Catch exp As Exception
             MessageBox.Show("Error on ReadFile : " & exp.Message)
+        Finally
+            If SR IsNot Nothing Then SR.Close()
         End Try
 
     End Sub
