@@ -49,6 +49,7 @@ Partial Public Class Form_Main
             Dim BOLT3 As Integer = TextBox_BOLT3.Text 'Number of horizontal bolts for cleat connection x-dir
             ' Used only to measure label strings; nothing is painted on the form.
             Dim Graph As Graphics = Me.CreateGraphics()
+            Dim LabelFont As New Font("Courier New", 8)
 
             ' The first bolt sits DIST2 past DIST1 and the last one DIST2 short of the cleat end,
             ' so both end distances are equal. Example: DIST1 10, three bolts, DIST3 76 and DIST2
@@ -171,7 +172,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + DIST1, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 - 2, yPos + 40 - FSPL1 - 2, 0)
 
             'Text for cleat to web dimension
-            DXF_Text("Dimension", xPos + iPostX + DIST1 / 2 - Graph.MeasureString(DIST1, New Font("Courier New", 8)).Width / 4, yPos + 25 - FSPL1, 0, New Font("Courier New", 8).Size, DIST1)
+            DXF_Text("Dimension", xPos + iPostX + DIST1 / 2 - Graph.MeasureString(DIST1, LabelFont).Width / 4, yPos + 25 - FSPL1, 0, LabelFont.Size, DIST1)
 
             'Web to bolt ldim
             DXF_Line("Dimension", xPos + iPostX + DIST1, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 + 2, yPos + 40 - FSPL1 + 2, 0)
@@ -179,7 +180,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + DIST1 + DIST2, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 + DIST2 + 2, yPos + 40 - FSPL1 + 2, 0)
             DXF_Line("Dimension", xPos + iPostX + DIST1 + DIST2, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 + DIST2 + 2, yPos + 40 - FSPL1 - 2, 0)
             'Text for web to bolt dimension
-            DXF_Text("Dimension", xPos + iPostX + DIST1 + DIST2 / 2 - Graph.MeasureString(DIST2, New Font("Courier New", 8)).Width / 4, yPos + 25 - FSPL1, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + iPostX + DIST1 + DIST2 / 2 - Graph.MeasureString(DIST2, LabelFont).Width / 4, yPos + 25 - FSPL1, 0, LabelFont.Size, DIST2)
 
             'All the below will refer to the lowest bolts on the cleat
             'Bolt to end of cleat dimension
@@ -188,7 +189,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Cleat_x, yPos + 40 - FSPL1, 0, xPos + iPostX + Cleat_x - 2, yPos + 40 - FSPL1 + 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Cleat_x, yPos + 40 - FSPL1, 0, xPos + iPostX + Cleat_x - 2, yPos + 40 - FSPL1 - 2, 0)
             'Text for bolt to edge of cleat dimension
-            DXF_Text("Dimension", xPos + iPostX + Cleat_x - DIST2 / 2 - Graph.MeasureString(DIST2, New Font("Courier New", 8)).Width / 4, yPos + 25 - FSPL1, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + iPostX + Cleat_x - DIST2 / 2 - Graph.MeasureString(DIST2, LabelFont).Width / 4, yPos + 25 - FSPL1, 0, LabelFont.Size, DIST2)
 
             'Next pick spacing for fasteners at bottom.
             For k As Integer = 1 To BOLT3 - 1
@@ -199,7 +200,7 @@ Partial Public Class Form_Main
                 DXF_Line("Dimension", xPos + iPostX + DIST1 + DIST2 + k * DIST3, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 + DIST2 + k * DIST3 - 2, yPos + 40 - FSPL1 + 2, 0)
                 DXF_Line("Dimension", xPos + iPostX + DIST1 + DIST2 + k * DIST3, yPos + 40 - FSPL1, 0, xPos + iPostX + DIST1 + DIST2 + k * DIST3 - 2, yPos + 40 - FSPL1 - 2, 0)
                 'Text for bolt spacing
-                DXF_Text("Dimension", xPos + iPostX + DIST1 + DIST2 + (k - 1) * DIST3 + DIST3 / 2 - Graph.MeasureString(DIST3, New Font("Courier New", 8)).Width / 4, yPos + 25 - FSPL1, 0, New Font("Courier New", 8).Size, DIST3)
+                DXF_Text("Dimension", xPos + iPostX + DIST1 + DIST2 + (k - 1) * DIST3 + DIST3 / 2 - Graph.MeasureString(DIST3, LabelFont).Width / 4, yPos + 25 - FSPL1, 0, LabelFont.Size, DIST3)
             Next
 
             'Y-dimension (verticle dimensions)
@@ -210,7 +211,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Flange_x, yPos + 50 + BEAM2 + 20 + FSPL1, 0, xPos + iPostX + Flange_x - 2, yPos + 50 + BEAM2 + 20 + FSPL1 + 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Flange_x, yPos + 50 + BEAM2 + 20 + FSPL1, 0, xPos + iPostX + Flange_x - 2, yPos + 50 + BEAM2 + 20 + FSPL1 - 2, 0)
             'Text for Flange and post
-            DXF_Text("Dimension", xPos + iPostX + Flange_x / 2 - Graph.MeasureString(Flange_x, New Font("Courier New", 8)).Width / 4, yPos + 50 + BEAM2 + 5 + FSPL1, 0, New Font("Courier New", 8).Size, Flange_x)
+            DXF_Text("Dimension", xPos + iPostX + Flange_x / 2 - Graph.MeasureString(Flange_x, LabelFont).Width / 4, yPos + 50 + BEAM2 + 5 + FSPL1, 0, LabelFont.Size, Flange_x)
 
             'Flange to first bolt585 gap
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2, 0, xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, 0)
@@ -221,7 +222,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, 0, xPos + iPostX + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, 0, xPos + iPostX + Cleat_x + 15 - 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 - 2, 0)
             'Text for Flange to first bolt gap
-            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 / 2 - Graph.MeasureString(DIST2, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 / 2 - Graph.MeasureString(DIST2, LabelFont).Width / 4, 0, LabelFont.Size, DIST2)
 
             'last bolt to edge of cleat
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2, 0, xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0)
@@ -230,7 +231,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + iPostX + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + iPostX + Cleat_x + 15 - 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             'Text for last bolt to edge of cleat
-            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2 / 2 - Graph.MeasureString(DIST2, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2 / 2 - Graph.MeasureString(DIST2, LabelFont).Width / 4, 0, LabelFont.Size, DIST2)
 
             'Next pick spacing for fasteners (Typical for (#) number of verticle rows)
             For k As Integer = 1 To BOLT2 - 1
@@ -241,7 +242,7 @@ Partial Public Class Form_Main
                 DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + k * DIST3, 0, xPos + iPostX + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + k * DIST3 - 2, 0)
                 DXF_Line("Dimension", xPos + iPostX + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + k * DIST3, 0, xPos + iPostX + Cleat_x + 15 - 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + k * DIST3 - 2, 0)
                 'Text for bolt to bolt spacing
-                DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (k - 1) * DIST3 + DIST3 / 2 - Graph.MeasureString(DIST3, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, DIST3)
+                DXF_Text("Dimension", xPos + iPostX + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (k - 1) * DIST3 + DIST3 / 2 - Graph.MeasureString(DIST3, LabelFont).Width / 4, 0, LabelFont.Size, DIST3)
             Next
 
             'Cleat thickness
@@ -253,7 +254,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 40, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + iPostX + Cleat_x + 40 + 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Cleat_x + 40, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + iPostX + Cleat_x + 40 - 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             'Text for cleat thickness
-            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 45, yPos + 50 + BEAM2 / 2 - Graph.MeasureString(Cleat_y, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, Cleat_y)
+            DXF_Text("Dimension", xPos + iPostX + Cleat_x + 45, yPos + 50 + BEAM2 / 2 - Graph.MeasureString(Cleat_y, LabelFont).Width / 4, 0, LabelFont.Size, Cleat_y)
 
             'Beam depth
             DXF_Line("Dimension", xPos + iPostX + DIST1 + iWallLengthX + 10, yPos + 50, 0, xPos + iPostX + DIST1 + iWallLengthX + 10, yPos + 50 + BEAM2, 0)
@@ -265,7 +266,7 @@ Partial Public Class Form_Main
             ' Label offsets use a quarter of the string width measured with the form's Graphics in
             ' screen units, not drawing units. Centring therefore depends on display settings
             ' rather than on the DXF text height of 8.
-            DXF_Text("Dimension", xPos + iPostX + iWallLengthX + 15, yPos + 50 + BEAM2 / 2 - Graph.MeasureString(BEAM2, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, BEAM2)
+            DXF_Text("Dimension", xPos + iPostX + DIST1 + iWallLengthX + 15, yPos + 50 + BEAM2 / 2 - Graph.MeasureString(BEAM2, LabelFont).Width / 4, 0, LabelFont.Size, BEAM2)
 
             'Begin detailed drawing of flange
             'Move drawing to the right
@@ -324,7 +325,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + DIST1, yPos + 30, 0, xPos + iPostX + DIST1 - 2, yPos + 30 + 2, 0)
 
             'Text for web to bolt dimension
-            DXF_Text("Dimension", xPos + iPostX + DIST1 / 2 - Graph.MeasureString(DIST1, New Font("Courier New", 8)).Width / 4, yPos + 10, 0, New Font("Courier New", 8).Size, DIST1)
+            DXF_Text("Dimension", xPos + iPostX + DIST1 / 2 - Graph.MeasureString(DIST1, LabelFont).Width / 4, yPos + 10, 0, LabelFont.Size, DIST1)
 
             'web to bolt  dimension
             DXF_Line("Dimension", xPos + iPostX + DIST1, yPos + 30, 0, xPos + iPostX + DIST1 + 2, yPos + 30 - 2, 0)
@@ -332,7 +333,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + DIST1 + STAG1v, yPos + 30, 0, xPos + iPostX + DIST1 + STAG1v - 2, yPos + 30 - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + DIST1 + STAG1v, yPos + 30, 0, xPos + iPostX + DIST1 + STAG1v - 2, yPos + 30 + 2, 0)
             'Text for web to bolt  dimension
-            DXF_Text("Dimension", xPos + iPostX + DIST1 + STAG1v / 2 - Graph.MeasureString(STAG1v, New Font("Courier New", 8)).Width / 4, yPos + 10, 0, New Font("Courier New", 8).Size, STAG1v)
+            DXF_Text("Dimension", xPos + iPostX + DIST1 + STAG1v / 2 - Graph.MeasureString(STAG1v, LabelFont).Width / 4, yPos + 10, 0, LabelFont.Size, STAG1v)
 
             'bolt to edge of flange dimension
             DXF_Line("Dimension", xPos + iPostX + Flange_x, yPos + 30, 0, xPos + iPostX + Flange_x - 2, yPos + 30 - 2, 0)
@@ -341,7 +342,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Flange_x - STAG1v, yPos + 30, 0, xPos + iPostX + Flange_x - STAG1v + 2, yPos + 30 - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Flange_x - STAG1v, yPos + 30, 0, xPos + iPostX + Flange_x - STAG1v + 2, yPos + 30 + 2, 0)
             'Text for web to bolt  dimension
-            DXF_Text("Dimension", xPos + iPostX + Flange_x - STAG1v / 2 - Graph.MeasureString(STAG1v, New Font("Courier New", 8)).Width / 4, yPos + 10, 0, New Font("Courier New", 8).Size, STAG1v)
+            DXF_Text("Dimension", xPos + iPostX + Flange_x - STAG1v / 2 - Graph.MeasureString(STAG1v, LabelFont).Width / 4, yPos + 10, 0, LabelFont.Size, STAG1v)
 
             'Next pick spacing
             For k As Integer = 1 To FSPL3 - 1
@@ -351,7 +352,7 @@ Partial Public Class Form_Main
                 DXF_Line("Dimension", xPos + iPostX + DIST1 + STAG1v + k * STAG3v, yPos + 30, 0, xPos + iPostX + DIST1 + STAG1v + k * STAG3v - 2, yPos + 30 - 2, 0)
                 DXF_Line("Dimension", xPos + iPostX + DIST1 + STAG1v + k * STAG3v, yPos + 30, 0, xPos + iPostX + DIST1 + STAG1v + k * STAG3v - 2, yPos + 30 + 2, 0)
                 'Text for bolt spacing
-                DXF_Text("Dimension", xPos + iPostX + DIST1 + STAG1v + (k - 1) * STAG3v + STAG3v / 2 - Graph.MeasureString(STAG3v, New Font("Courier New", 8)).Width / 4, yPos + 10, 0, New Font("Courier New", 8).Size, STAG3v)
+                DXF_Text("Dimension", xPos + iPostX + DIST1 + STAG1v + (k - 1) * STAG3v + STAG3v / 2 - Graph.MeasureString(STAG3v, LabelFont).Width / 4, yPos + 10, 0, LabelFont.Size, STAG3v)
             Next
 
             'Below here are verticle dimensions
@@ -366,7 +367,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + STAG1v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + STAG1v - 2, 0)
             'Text for staggerat top of plate
 
-            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v / 2 - Graph.MeasureString(STAG1v, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, STAG1v)
+            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v / 2 - Graph.MeasureString(STAG1v, LabelFont).Width / 4, 0, LabelFont.Size, STAG1v)
             ' Mirror of the top stagger, measured down from Flange_z.
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z, 0, xPos + iPostX + Flange_x + 20 - 2, yPos + 50 + Flange_z - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + Flange_z - 2, 0)
@@ -374,7 +375,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z - STAG1v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + Flange_z - STAG1v + 2, 0)
 
             'Text for bottom stagger
-            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + Flange_z - STAG1v / 2 - Graph.MeasureString(STAG1v, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, STAG1v)
+            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + Flange_z - STAG1v / 2 - Graph.MeasureString(STAG1v, LabelFont).Width / 4, 0, LabelFont.Size, STAG1v)
 
             ' With no stagger both row sets lie on one line, so this dimension is drawn only when
             ' STAG2v is positive.
@@ -387,7 +388,7 @@ Partial Public Class Form_Main
                 DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + STAG1v + STAG2v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + STAG1v + STAG2v - 2, 0)
 
                 'Text for stagger at top of plate
-                DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v + STAG2v / 2 - Graph.MeasureString(STAG2v, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, STAG2v)
+                DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v + STAG2v / 2 - Graph.MeasureString(STAG2v, LabelFont).Width / 4, 0, LabelFont.Size, STAG2v)
 
                 DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z - STAG1v, 0, xPos + iPostX + Flange_x + 20 - 2, yPos + 50 + Flange_z - STAG1v - 2, 0)
                 DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z - STAG1v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + Flange_z - STAG1v - 2, 0)
@@ -395,7 +396,7 @@ Partial Public Class Form_Main
                 DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z - STAG1v - STAG2v, 0, xPos + iPostX + Flange_x + 20 - 2, yPos + 50 + Flange_z - STAG1v - STAG2v + 2, 0)
                 DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + Flange_z - STAG1v - STAG2v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + Flange_z - STAG1v - STAG2v + 2, 0)
                 'Text for bottom stagger
-                DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + Flange_z - STAG1v - STAG2v / 2 - Graph.MeasureString(STAG2v, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, STAG2v)
+                DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + Flange_z - STAG1v - STAG2v / 2 - Graph.MeasureString(STAG2v, LabelFont).Width / 4, 0, LabelFont.Size, STAG2v)
 
             End If
 
@@ -408,7 +409,7 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + STAG1v + STAG2v + STAG4v, 0, xPos + iPostX + Flange_x + 20 - 2, yPos + 50 + STAG1v + STAG2v + STAG4v - 2, 0)
             DXF_Line("Dimension", xPos + iPostX + Flange_x + 20, yPos + 50 + STAG1v + STAG2v + STAG4v, 0, xPos + iPostX + Flange_x + 20 + 2, yPos + 50 + STAG1v + STAG2v + STAG4v - 2, 0)
             'Text for first bolt to last bolt
-            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v + STAG2v + STAG4v / 2 - Graph.MeasureString(STAG4v, New Font("Courier New", 8)).Width / 4, 0, New Font("Courier New", 8).Size, STAG4v)
+            DXF_Text("Dimension", xPos + iPostX + Flange_x + 30, yPos + 50 + STAG1v + STAG2v + STAG4v / 2 - Graph.MeasureString(STAG4v, LabelFont).Width / 4, 0, LabelFont.Size, STAG4v)
 
             Dim DXFText As String
             Dim DXFLines() As String 'Temp str array to hold the dxf text file
@@ -424,6 +425,8 @@ Partial Public Class Form_Main
             Next
 
             dxf.Close()
+            LabelFont.Dispose()
+            Graph.Dispose()
 
         Catch ex As Exception
             ' The error is only shown, so the caller cannot tell that the file was not written.
