@@ -217,7 +217,7 @@ Partial Public Class Form_Main
       '
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xBase_x + xBase_z + Cleat_x + 15 - 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xBase_x + xBase_z + Cleat_x + 15 + 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
-      MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
+      MyGraphics.DrawString(TextBox_DIST2.Text, fm, Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
       '
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y)
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xBase_x + xBase_z + Cleat_x + 15 - 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text) + 2)
@@ -225,7 +225,7 @@ Partial Public Class Form_Main
       '
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y, xBase_x + xBase_z + Cleat_x + 15 - 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - 2)
       MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y, xBase_x + xBase_z + Cleat_x + 15 + 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - 2)
-      MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
+      MyGraphics.DrawString(TextBox_DIST2.Text, fm, Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
       '
       '
       i = 1
@@ -237,7 +237,7 @@ Partial Public Class Form_Main
         '
         MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + i * CInt(TextBox_DIST3.Text), xBase_x + xBase_z + Cleat_x + 15 - 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + i * CInt(TextBox_DIST3.Text) - 2)
         MyGraphics.DrawLine(BPenLine, xBase_x + xBase_z + Cleat_x + 15, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + i * CInt(TextBox_DIST3.Text), xBase_x + xBase_z + Cleat_x + 15 + 2, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + i * CInt(TextBox_DIST3.Text) - 2)
-        MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (i - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST3.Text, fm, Brushes.MidnightBlue, xBase_x + xBase_z + Cleat_x + 20, xBase_y + 50 + CInt((d1 - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (i - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
         i = i + 1
       Loop
       '
@@ -377,6 +377,9 @@ Partial Public Class Form_Main
     '
     ' ******************** end *******************
     '
+    fm.Dispose()
+    myDrawing.Dispose()
+    t.Dispose()
   End Sub
   '
 End Class
