@@ -315,14 +315,14 @@ Partial Public Class Form_Main
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xPosi + sx + Cleat_x + 15 - 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xPosi + sx + Cleat_x + 15 + 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
       ' The label is the box text as typed, not b as formatted.
-      MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
+      MyGraphics.DrawString(TextBox_DIST2.Text, myfont, Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
 
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y)
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xPosi + sx + Cleat_x + 15 - 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text) + 2)
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xPosi + sx + Cleat_x + 15 + 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text) + 2)
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y, xPosi + sx + Cleat_x + 15 - 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - 2)
       MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y, xPosi + sx + Cleat_x + 15 + 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - 2)
-      MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
+      MyGraphics.DrawString(TextBox_DIST2.Text, myfont, Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
 
       Count_y = 1
       While Count_y < CInt(TextBox_BOLT2.Text)
@@ -331,7 +331,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (Count_y - 1) * CInt(TextBox_DIST3.Text), xPosi + sx + Cleat_x + 15 + 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (Count_y - 1) * CInt(TextBox_DIST3.Text) + 2)
         MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + Count_y * CInt(TextBox_DIST3.Text), xPosi + sx + Cleat_x + 15 - 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + Count_y * CInt(TextBox_DIST3.Text) - 2)
         MyGraphics.DrawLine(BPenLine, xPosi + sx + Cleat_x + 15, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + Count_y * CInt(TextBox_DIST3.Text), xPosi + sx + Cleat_x + 15 + 2, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + Count_y * CInt(TextBox_DIST3.Text) - 2)
-        MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (Count_y - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST3.Text, myfont, Brushes.MidnightBlue, xPosi + sx + Cleat_x + 20, yPosi + 50 + CInt((Flange_Width - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (Count_y - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
         Count_y = Count_y + 1
       End While
 
@@ -535,5 +535,8 @@ Partial Public Class Form_Main
     End If
     'Ende Ansicht Oben
 
+    Thicker_Line.Dispose()
+    GraphicsX.Dispose()
+    myfont.Dispose()
   End Sub
 End Class
