@@ -105,6 +105,7 @@ Partial Public Class Form_Main
             TempBool = CanDraw()
             If TempBool = True Then Call Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
         Catch exp As Exception
+            Check_Save = 0
             MessageBox.Show("Error on ReadFile : " & exp.Message)
         Finally
             If SR IsNot Nothing Then SR.Close()

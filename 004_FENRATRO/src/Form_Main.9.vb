@@ -1,6 +1,7 @@
 Imports System.ComponentModel
 Imports System.IO
 Imports System.Threading
+Imports System.Globalization
 
 Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
@@ -34,9 +35,9 @@ Partial Public Class Form_Main
             ' The solver runs only when FillAllData returns True. Otherwise the tab changes
             ' without a run.
             If FillAllData(TabControl.SelectedIndex) = True Then
-                Dim streamw As StreamWriter
+                Dim streamw As StreamWriter = Nothing
                 Dim stream1 As StreamReader
-                Dim stream2 As StreamReader
+                Dim stream2 As StreamReader = Nothing
                 Try
                     ' input.dat is overwritten on every run. Each keyword line is followed by its
                     ' value lines with fields separated by single spaces. A value that contains a
@@ -120,10 +121,9 @@ Partial Public Class Form_Main
                         ' The form stays hidden while the solver runs and the results are parsed.
                         Me.Hide()
                         ' The bin folder path goes to the batch file as its argument.
-                        Process.Start(Application.StartupPath + "\bin\FENRATRO.bat", Application.StartupPath + "\bin")
-                        ' Process.Start returns without waiting for the batch file to finish. The
-                        ' output files are read after this fixed two-second pause, not after the
-                        ' solver exits.
+                        Process.Start(Application.StartupPath + "\bin\FENRATRO.bat", Application.StartupPath + "\bin").WaitForExit()
+                        ' The batch file is waited on until it exits. The output files are read
+                        ' after that and a further two-second pause.
                         Thread.Sleep(2000)
                     Catch ex As Exception
                         MessageBox.Show("Error on Process : " + ex.Message)
@@ -157,21 +157,21 @@ Partial Public Class Form_Main
                     ' 15) is the third column, characters 30 to 44. A shorter line throws
                     ' ArgumentOutOfRangeException, and a missing line makes ReadLine return
                     ' Nothing. Either error lands in the outer Catch.
-                    TextBox_RESULT1.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT1.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
                     ' These skipped lines and the column offsets below depend on the exact line
                     ' layout of DUMP.out. Adding or removing a ReadLine shifts every later result.
                     stream2.ReadLine()
                     stream2.ReadLine()
 
-                    TextBox_RESULT2.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT2.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
-                    TextBox_RESULT3.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT3.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
                     stream2.ReadLine()
 
-                    TextBox_RESULT4.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT5.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT4.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT5.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
 
                     stream2.ReadLine()
@@ -183,17 +183,17 @@ Partial Public Class Form_Main
                     stream2.ReadLine()
 
                     temp_result = stream2.ReadLine()
-                    TextBox_RESULT6.Text = Math.Round(Double.Parse(temp_result.Substring(30, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT7.Text = Math.Round(Double.Parse(temp_result.Substring(60, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT6.Text = Math.Round(Double.Parse(temp_result.Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT7.Text = Math.Round(Double.Parse(temp_result.Substring(60, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
 
                     temp_result = stream2.ReadLine()
-                    TextBox_RESULT8.Text = Math.Round(Double.Parse(temp_result.Substring(30, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT9.Text = Math.Round(Double.Parse(temp_result.Substring(45, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT8.Text = Math.Round(Double.Parse(temp_result.Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT9.Text = Math.Round(Double.Parse(temp_result.Substring(45, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
 
                     temp_result = stream2.ReadLine()
-                    TextBox_RESULT10.Text = Math.Round(Double.Parse(temp_result.Substring(15, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT10.Text = Math.Round(Double.Parse(temp_result.Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
 
 
                     stream2.ReadLine()
@@ -204,8 +204,8 @@ Partial Public Class Form_Main
                     ' the OPTI line. So this test must use the same checkbox state that was
                     ' written there.
                     If CheckBox_OPTSC.Checked = True Then
-                        TextBox_RESULT11.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
-                        TextBox_RESULT12.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
+                        TextBox_RESULT11.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                        TextBox_RESULT12.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     Else
                         ' With the slip option off these boxes are hidden, and they get 0.00 so
                         ' the text stays numeric.
@@ -339,6 +339,13 @@ Partial Public Class Form_Main
                 Catch ex As Exception
                     Me.Show()
                     MessageBox.Show("Error on Select Design Tab : " + ex.Message)
+                Finally
+                    If streamw IsNot Nothing Then
+                        streamw.Close()
+                    End If
+                    If stream2 IsNot Nothing Then
+                        stream2.Close()
+                    End If
                 End Try
 
 
@@ -390,8 +397,8 @@ Partial Public Class Form_Main
             fildiag.Filter = "Bending Splice Plate Files (*.fenratro)|*.fenratro|All Files (*.*)|*.*"
             If fildiag.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim thisFile = fildiag.FileName()
-                ' These are set before ReadFile runs, so they stay set even when ReadFile throws.
-                ' A later Save then writes to this path without asking.
+                ' These are set before ReadFile runs. A later Save writes to this path without
+                ' asking, unless reading failed: ReadFile then sets Check_Save back to 0.
                 Check_Save = 1
                 File_Save = thisFile
                 ReadFile(thisFile)

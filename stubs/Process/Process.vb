@@ -1,5 +1,5 @@
 ' Stands in for System.Diagnostics.Process.Start, the one member of the framework's Process that
-' the tools call. Mono 6.8's shell-execute, which Process.Start uses for a file that is not a
+' the tools call; it hands back the framework's Process it started, which a design run waits on. Mono 6.8's shell-execute, which Process.Start uses for a file that is not a
 ' program, gives up before it runs xdg-open, so Help.chm never opened ("Access denied"). Compiled
 ' as source into each tool, this class takes the place of the framework's: a program or script
 ' (.exe, .bat) starts as before through the framework's Process, and any other file is handed to
@@ -8,11 +8,11 @@ Namespace Global.System.Diagnostics
 
     Public Class Process
 
-        Public Shared Sub Start(ByVal fileName As String)
-            Start(fileName, "")
-        End Sub
+        Public Shared Function Start(ByVal fileName As String) As Object
+            Return Start(fileName, "")
+        End Function
 
-        Public Shared Sub Start(ByVal fileName As String, ByVal arguments As String)
+        Public Shared Function Start(ByVal fileName As String, ByVal arguments As String) As Object
             Dim info As New ProcessStartInfo(fileName, arguments)
             Select Case IO.Path.GetExtension(fileName).ToLower()
                 Case ".exe", ".bat"
@@ -21,10 +21,10 @@ Namespace Global.System.Diagnostics
                     info = New ProcessStartInfo("xdg-open", """" & fileName.Replace("\", "/") & """") With {.UseShellExecute = False}
             End Select
             Try
-                Type.GetType("System.Diagnostics.Process, System").GetMethod("Start", {GetType(ProcessStartInfo)}).Invoke(Nothing, {info})
+                Return Type.GetType("System.Diagnostics.Process, System").GetMethod("Start", {GetType(ProcessStartInfo)}).Invoke(Nothing, {info})
             Catch ex As Reflection.TargetInvocationException
                 Throw ex.InnerException
             End Try
-        End Sub
+        End Function
     End Class
 End Namespace
