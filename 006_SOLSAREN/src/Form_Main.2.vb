@@ -31,6 +31,7 @@ Partial Public Class Form_Main
         Dim beam_web As Single = CSng(TextBox_BEAM6.Text)
         Dim blue_dash As New Pen(Color.Black, 1)
         blue_dash.DashStyle = Drawing2D.DashStyle.Dash
+        Dim label_font As New Font("Courier New", 8)
 
         ' Overall plate width: DIST1 + (BOLT3 - 1) * DIST3 + 2 * DIST2. With DIST1 = 10, BOLT3 =
         ' 3, DIST3 = 60 and DIST2 = 40 this gives 10 + 120 + 80 = 210.
@@ -63,7 +64,7 @@ Partial Public Class Form_Main
                 ' The circle's diameter is BOLT4 / 2, and it is raised by BOLT4 / 4 so that it
                 ' sits centred on the row line. For example, BOLT4 = 20 gives a diameter of 10
                 ' raised by 5.
-                MyGraphics.DrawEllipse(BPen3, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + CInt((j - 1) * TextBox_DIST3.Text), yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + CInt((i - 1) * TextBox_DIST3.Text) - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))
+                MyGraphics.DrawEllipse(BPen3, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + CInt((j - 1) * TextBox_DIST3.Text) - CInt(TextBox_BOLT4.Text / 4), yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + CInt((i - 1) * TextBox_DIST3.Text) - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))
             Next
         Next
 
@@ -77,6 +78,7 @@ Partial Public Class Form_Main
         ' fractional offsets are kept rather than rounded.
         MyGraphics.DrawLine(blue_dash, xloc + width + CInt(TextBox_DIST1.Text), yloc + 50 + plate_thick + beam_web, xloc + width + CInt(TextBox_DIST1.Text) + width2, yloc + 50 + plate_thick + beam_web) 'beam
         MyGraphics.DrawLine(blue_dash, xloc + width + CInt(TextBox_DIST1.Text), yloc + 50 + height - plate_thick - beam_web, xloc + width + CInt(TextBox_DIST1.Text) + width2, yloc + 50 + height - plate_thick - beam_web)  'beam
+        blue_dash.Dispose()
 
         ' The left beam end runs only from each flange to the plate edge, leaving a gap where the
         ' plate lies.
@@ -97,7 +99,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) - 2, yloc + 40 - 2)
         ' Labels sit at yloc + 25, above the dimension line at yloc + 40. The - 8 shifts the text
         ' left to roughly centre it on the span.
-        MyGraphics.DrawString(TextBox_DIST1.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text / 2) - 8, yloc + 25)
+        MyGraphics.DrawString(TextBox_DIST1.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text / 2) - 8, yloc + 25)
 
         MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text), yloc + 40)
         MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + 2, yloc + 40 + 2)
@@ -105,7 +107,7 @@ Partial Public Class Form_Main
 
         MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) - 2, yloc + 40 + 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) - 2, yloc + 40 - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text / 2) - 8, yloc + 25)
+        MyGraphics.DrawString(TextBox_DIST2.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text / 2) - 8, yloc + 25)
 
         ' The far edge distance is measured back from the plate's right edge, so it stays correct
         ' whatever the bolt count.
@@ -114,7 +116,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x - CInt(TextBox_DIST2.Text), yloc + 40, xloc + width + Cleat_x - CInt(TextBox_DIST2.Text) + 2, yloc + 40 - 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x, yloc + 40, xloc + width + Cleat_x - 2, yloc + 40 + 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x, yloc + 40, xloc + width + Cleat_x - 2, yloc + 40 - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x - CInt(TextBox_DIST2.Text / 2) - 8, yloc + 25)
+        MyGraphics.DrawString(TextBox_DIST2.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x - CInt(TextBox_DIST2.Text / 2) - 8, yloc + 25)
 
         ' One spacing per gap between columns, so BOLT3 - 1 dimensions. A single column draws
         ' none.
@@ -125,7 +127,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + (col - 1) * CInt(TextBox_DIST3.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + (col - 1) * CInt(TextBox_DIST3.Text) + 2, yloc + 40 - 2)
             MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + col * CInt(TextBox_DIST3.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + col * CInt(TextBox_DIST3.Text) - 2, yloc + 40 + 2)
             MyGraphics.DrawLine(BPenLine, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + col * CInt(TextBox_DIST3.Text), yloc + 40, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + col * CInt(TextBox_DIST3.Text) - 2, yloc + 40 - 2)
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + (col - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8, yloc + 25)
+            MyGraphics.DrawString(TextBox_DIST3.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + CInt(TextBox_DIST1.Text) + CInt(TextBox_DIST2.Text) + (col - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8, yloc + 25)
             col += 1
         Loop
 
@@ -141,7 +143,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x, yloc + 50 + height + 20, xloc + width + Cleat_x - 2, yloc + 50 + height + 20 - 2)
         ' Cleat_x is a Double, so the label shows whatever decimals the width calculation
         ' produced.
-        MyGraphics.DrawString(Cleat_x, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x / 2 - 8, yloc + 50 + height + 5)
+        MyGraphics.DrawString(Cleat_x, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x / 2 - 8, yloc + 50 + height + 5)
 
         'Dist y
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2), xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text))
@@ -150,7 +152,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2), xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xloc + width + Cleat_x + 15 - 2, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text), xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text / 2) - 8)
 
         ' This uses the rounded centring offset plus the unrounded Cleat_y, which matches the
         ' plate outline drawn earlier.
@@ -159,7 +161,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text), xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text) + 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y, xloc + width + Cleat_x + 15 - 2, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y, xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
+        MyGraphics.DrawString(TextBox_DIST2.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - CInt(TextBox_DIST2.Text / 2) - 8)
 
         'Dist y plate bolts
         Dim row As Integer = 1
@@ -170,7 +172,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (row - 1) * CInt(TextBox_DIST3.Text), xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (row - 1) * CInt(TextBox_DIST3.Text) + 2)
             MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + row * CInt(TextBox_DIST3.Text), xloc + width + Cleat_x + 15 - 2, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + row * CInt(TextBox_DIST3.Text) - 2)
             MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 15, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + row * CInt(TextBox_DIST3.Text), xloc + width + Cleat_x + 15 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + row * CInt(TextBox_DIST3.Text) - 2)
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (row - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
+            MyGraphics.DrawString(TextBox_DIST3.Text, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 20, yloc + 50 + CInt((height - Cleat_y) / 2) + CInt(TextBox_DIST2.Text) + (row - 1) * CInt(TextBox_DIST3.Text) + CInt(TextBox_DIST3.Text / 2) - 8)
             row += 1
         Loop
 
@@ -182,7 +184,8 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 40, yloc + 50 + CInt((height - Cleat_y) / 2), xloc + width + Cleat_x + 40 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 40, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y, xloc + width + Cleat_x + 40 - 2, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - 2)
         MyGraphics.DrawLine(BPenLine, xloc + width + Cleat_x + 40, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y, xloc + width + Cleat_x + 40 + 2, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y - 2)
-        MyGraphics.DrawString(Cleat_y, New Font("Courier New", 8), System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 45, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y / 2 - 8)
+        MyGraphics.DrawString(Cleat_y, label_font, System.Drawing.Brushes.MidnightBlue, xloc + width + Cleat_x + 45, yloc + 50 + CInt((height - Cleat_y) / 2) + Cleat_y / 2 - 8)
+        label_font.Dispose()
 
     End Sub
 
