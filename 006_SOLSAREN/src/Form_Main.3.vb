@@ -28,6 +28,7 @@ Partial Public Class Form_Main
         Dim x, y, Width As Single
         Dim i, n_hor, n_vert As Integer
         Dim Pen_dash As New Pen(Color.Black, 1)
+        Dim Label_font As New Drawing.Font("Courier New", 8)
         Pen_dash.DashStyle = Drawing2D.DashStyle.Dash
 
         ' Начальная позиция прямоугольного поля рисования
@@ -175,7 +176,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + x, yLoc + 40, xLoc + Offset_width + x - 2, yLoc + 40 - 2)
         ' Labels print the field text as typed, while the line length comes from the parsed value.
         ' An entry like "40.0" shows exactly so.
-        MyGraphics.DrawString(TextBox_DIST1.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, xLoc + Offset_width + x / 2 - 8, yLoc + 25)
+        MyGraphics.DrawString(TextBox_DIST1.Text, Label_font, Brushes.MidnightBlue, xLoc + Offset_width + x / 2 - 8, yLoc + 25)
 
         ' Вторая размерная линия
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + x, yLoc + 40, xLoc + Offset_width + x + y, yLoc + 40)
@@ -183,7 +184,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + x, yLoc + 40, xLoc + Offset_width + x + 2, yLoc + 40 - 2)
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + x + y, yLoc + 40, xLoc + Offset_width + x + y - 2, yLoc + 40 + 2)
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + x + y, yLoc + 40, xLoc + Offset_width + x + y - 2, yLoc + 40 - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, xLoc + Offset_width + x + y / 2 - 8, yLoc + 25)
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_font, Brushes.MidnightBlue, xLoc + Offset_width + x + y / 2 - 8, yLoc + 25)
 
         ' Третья размерная линия
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + Cleat_x - y, yLoc + 40, xLoc + Offset_width + Cleat_x, yLoc + 40)
@@ -191,7 +192,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + Cleat_x - y, yLoc + 40, xLoc + Offset_width + Cleat_x - y + 2, yLoc + 40 - 2)
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + Cleat_x, yLoc + 40, xLoc + Offset_width + Cleat_x - 2, yLoc + 40 + 2)
         MyGraphics.DrawLine(BPenLine, xLoc + Offset_width + Cleat_x, yLoc + 40, xLoc + Offset_width + Cleat_x - 2, yLoc + 40 - 2)
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, xLoc + Offset_width + Cleat_x - y / 2 - 8, yLoc + 25)
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_font, Brushes.MidnightBlue, xLoc + Offset_width + Cleat_x - y / 2 - 8, yLoc + 25)
         ' -------------------------------------------------------------------------------------------
 
         ' Рисование размерных линий захваток болтов
@@ -202,7 +203,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + x + y + (i - 1) * hole_step), CSng(yLoc + 40), CSng(xLoc + Offset_width + x + y + (i - 1) * hole_step + 2), CSng(yLoc + 40 - 2))
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + x + y + (i) * hole_step), CSng(yLoc + 40), CSng(xLoc + Offset_width + x + y + (i) * hole_step - 2), CSng(yLoc + 40 + 2))
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + x + y + (i) * hole_step), CSng(yLoc + 40), CSng(xLoc + Offset_width + x + y + (i) * hole_step - 2), CSng(yLoc + 40 - 2))
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + x + y + (i - 1) * hole_step + hole_step / 2 - 8), CSng(yLoc + 25))
+            MyGraphics.DrawString(TextBox_DIST3.Text, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + x + y + (i - 1) * hole_step + hole_step / 2 - 8), CSng(yLoc + 25))
         Next i
 
         ' Конечный размер
@@ -211,7 +212,7 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, (CSng(xLoc + Offset_width)), CSng(yLoc + 50 + Width + 20), CSng(xLoc + Offset_width + 2), CSng(yLoc + 50 + Width + 20 - 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x), CSng(yLoc + 50 + Width + 20), CSng(xLoc + Offset_width + Cleat_x - 2), CSng(yLoc + 50 + Width + 20 + 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x), CSng(yLoc + 50 + Width + 20), CSng(xLoc + Offset_width + Cleat_x - 2), CSng(yLoc + 50 + Width + 20 - 2))
-        MyGraphics.DrawString(Cleat_x, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x / 2 - 8), CSng(yLoc + 50 + Width + 5))
+        MyGraphics.DrawString(Cleat_x, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x / 2 - 8), CSng(yLoc + 50 + Width + 5))
 
         ' Размеры вдоль оси колонны
         ' -------------------------------------------------------------------------------------------
@@ -224,14 +225,14 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y), CSng(xLoc + Offset_width + Cleat_x + 15 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y - 2))
         ' The vertical chain sits 15 right of the plate, with labels 5 further right. It starts
         ' with the top edge distance.
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y / 2 - 8))
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y / 2 - 8))
 
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y), CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y), CSng(xLoc + Offset_width + Cleat_x + 15 - 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y + 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y), CSng(xLoc + Offset_width + Cleat_x + 15 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y + 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y), CSng(xLoc + Offset_width + Cleat_x + 15 - 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y), CSng(xLoc + Offset_width + Cleat_x + 15 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - 2))
-        MyGraphics.DrawString(TextBox_DIST2.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y / 2 - 8))
+        MyGraphics.DrawString(TextBox_DIST2.Text, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - y / 2 - 8))
         ' -------------------------------------------------------------------------------------------
         For i = 1 To CInt(TextBox_BOLT2.Text) - 1
             ' There are one fewer vertical pitch segment than hole rows.
@@ -240,7 +241,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15 + 0), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i - 1) * hole_step), CSng(xLoc + Offset_width + Cleat_x + 15 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i - 1) * hole_step + 2))
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i) * hole_step), CSng(xLoc + Offset_width + Cleat_x + 15 - 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i) * hole_step - 2))
             MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 15), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i) * hole_step), CSng(xLoc + Offset_width + Cleat_x + 15 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i) * hole_step - 2))
-            MyGraphics.DrawString(TextBox_DIST3.Text, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i - 1) * hole_step + hole_step / 2 - 8))
+            MyGraphics.DrawString(TextBox_DIST3.Text, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 15 + 5), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + y + (i - 1) * hole_step + hole_step / 2 - 8))
         Next i
         ' -------------------------------------------------------------------------------------------
 
@@ -252,8 +253,12 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 40), CSng(yLoc + 50 + (Width - Cleat_y) / 2), CSng(xLoc + Offset_width + Cleat_x + 40 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 40), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y), CSng(xLoc + Offset_width + Cleat_x + 40 - 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - 2))
         MyGraphics.DrawLine(BPenLine, CSng(xLoc + Offset_width + Cleat_x + 40), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y), CSng(xLoc + Offset_width + Cleat_x + 40 + 2), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y - 2))
-        MyGraphics.DrawString(Cleat_y, New Drawing.Font("Courier New", 8), Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 45), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y / 2 - 8))
+        MyGraphics.DrawString(Cleat_y, Label_font, Brushes.MidnightBlue, CSng(xLoc + Offset_width + Cleat_x + 45), CSng(yLoc + 50 + (Width - Cleat_y) / 2 + Cleat_y / 2 - 8))
         ' -------------------------------------------------------------------------------------------
+
+        Label_font.Dispose()
+        Pen_dash.Dispose()
+        bm.Dispose()
 
     End Sub
 
