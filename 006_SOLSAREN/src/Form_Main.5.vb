@@ -123,11 +123,10 @@ Partial Public Class Form_Main
                             File.Delete(Application.StartupPath & "\bin\DUMP.out")
                         End If
                         Me.Hide()
-                        ' Process.Start returns without waiting for the batch file to finish. Only
-                        ' the 500 ms pause below separates starting the solver from reading its
-                        ' outputs, so a longer run leaves SOLSAREN.out absent and the read fails into
-                        ' the outer Catch. The bin folder path is passed as the batch argument.
-                        System.Diagnostics.Process.Start(Application.StartupPath & "\bin\SOLSAREN.bat", Application.StartupPath & "\bin")
+                        ' Process.Start returns without waiting for the batch file to finish, so
+                        ' WaitForExit holds the reading of its outputs until the run has ended.
+                        ' The bin folder path is passed as the batch argument.
+                        System.Diagnostics.Process.Start(Application.StartupPath & "\bin\SOLSAREN.bat", Application.StartupPath & "\bin").WaitForExit()
                         Threading.Thread.Sleep(500)
                     Catch ex
                         MessageBox.Show("Error on Process : " & ex.Message)
@@ -276,6 +275,12 @@ Partial Public Class Form_Main
                         MsgBox(NoName)
                     End If
                 Catch ex2
+                    If Not fo Is Nothing Then
+                        fo.Close()
+                    End If
+                    If Not f1 Is Nothing Then
+                        f1.Close()
+                    End If
                     Me.Show()
                     MessageBox.Show("Error on Select Design Tab : " & ex2.Message)
                 End Try
@@ -339,7 +344,7 @@ Partial Public Class Form_Main
             If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim solsarenFile As String = OpenFileDialog1.FileName
                 ' The file name is recorded before ReadFile runs, so a later Save overwrites this
-                ' file without asking, even if reading it failed.
+                ' file without asking, unless reading failed: ReadFile then sets Check_Save back to 0.
                 Check_Save = 1
                 File_Save = solsarenFile
                 ReadFile(solsarenFile)
