@@ -88,7 +88,7 @@ Partial Public Class Form_Main
             TabControl.SelectedIndex = 1
             MsgBox("Plase select Cleat Grade")
             Button_CleatGrade.Select()
-        ElseIf TextBox_CLEAT2.Text = String.Empty Or IsInteger(TextBox_CLEAT2.Text) = False Or beNumber(TextBox_CLEAT2.Text) <= 0 Then
+        ElseIf TextBox_CLEAT2.Text = String.Empty Or IsInteger(TextBox_CLEAT2.Text) = False Or beNumber(TextBox_CLEAT2.Text) <= 0 Or beNumber(TextBox_CLEAT2.Text) > 2 Then
             TabControl.SelectedIndex = 1
             MsgBox("Incorrect format - Number of Cleat Plate must be 1 or 2")
             TextBox_CLEAT2.Select()
@@ -128,7 +128,7 @@ Partial Public Class Form_Main
             TabControl.SelectedIndex = 1
             MsgBox("Plase select Weld Grade")
             Button_WeldGrade.Select()
-        ElseIf TextBox_WELD3.Text = String.Empty Or IsInteger(TextBox_WELD3.Text) = False Or beNumber(TextBox_WELD3.Text) <= 0 Then
+        ElseIf TextBox_WELD3.Text = String.Empty Or IsInteger(TextBox_WELD3.Text) = False Or beNumber(TextBox_WELD3.Text) <= 0 Or beNumber(TextBox_WELD3.Text) > 2 Then
             TabControl.SelectedIndex = 1
             MsgBox("Incorrect format - Number of Weld Side must be 1 or 2")
             TextBox_WELD3.Select()
