@@ -175,6 +175,10 @@ Partial Public Class Form_Main
         distSize = myGraphics1.MeasureString(BEAM_H, myFont1)
         MyGraphics.DrawString(BEAM_H, myFont1, Brushes.MidnightBlue, xStart + xWidth + dist1 + eCont_w + 25, yStart + 50 + BEAM_H / 2 - distSize.Height / 2)
 
+        myPen2.Dispose()
+        myFont1.Dispose()
+        myGraphics1.Dispose()
+
     End Sub
 
 End Class
