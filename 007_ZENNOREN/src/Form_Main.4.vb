@@ -210,6 +210,10 @@ Partial Public Class Form_Main
         MyGraphics.DrawLine(BPenLine, xStart + Beam_c + Dist1 + PlateLen + 20, yStart + 50 + Beam_d, xStart + Beam_c + Dist1 + PlateLen + 20 + 2, yStart + 50 + Beam_d - 2)
         MyGraphics.DrawString(CStr(Beam_d), MsgFont, Brushes.MidnightBlue, xStart + Beam_c + Dist1 + PlateLen + 25, yStart + 50 + Beam_d / 2 - g.MeasureString(CStr(Beam_d), MsgFont).Height / 2)
 
+        ArrowPen.Dispose()
+        MsgFont.Dispose()
+        g.Dispose()
+
     End Sub
 
 
