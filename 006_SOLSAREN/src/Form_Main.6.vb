@@ -279,8 +279,8 @@ Partial Public Class Form_Main
     ''' skipped, 3 force, 2 skipped, 4 weld, 2 skipped, 2 options (True or False), 1 skipped.
     ''' </summary>
     Private Sub ReadFile(ByVal FileName As String)
+        Dim FSTMem As StreamReader = Nothing
         Try
-            Dim FSTMem As StreamReader
             Dim texts As String
             FSTMem = New StreamReader(FileName)
             ' Lines read into texts are discarded and only keep the position in the file. Removing
@@ -351,6 +351,8 @@ Partial Public Class Form_Main
             ' before the failure keep their new values.
             Check_Save = 0
             MessageBox.Show("Error on ReadFile : " & ex.Message)
+        Finally
+            If FSTMem IsNot Nothing Then FSTMem.Close()
         End Try
 
     End Sub

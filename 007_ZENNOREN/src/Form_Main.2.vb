@@ -334,8 +334,8 @@ Partial Public Class Form_Main
     ''' skipped, 4 weld, 1 skipped.
     ''' </summary>
     Private Sub ReadFile(ByVal FileName As String)
+        Dim FSTMem As StreamReader = Nothing
         Try
-            Dim FSTMem As StreamReader
             Dim texts As String
             FSTMem = New StreamReader(FileName)
             ' Lines read into texts are discarded and only keep the position in the file. Removing
@@ -392,6 +392,8 @@ Partial Public Class Form_Main
             ' Any failure, such as a missing or unreadable file, ends up here. Fields assigned
             ' before the failure keep their new values.
             MessageBox.Show("Error on ReadFile : " & ex.Message)
+        Finally
+            If FSTMem IsNot Nothing Then FSTMem.Close()
         End Try
 
     End Sub
