@@ -207,7 +207,8 @@ Partial Public Class Form_Main
             fildiag.InitialDirectory = My.Computer.FileSystem.SpecialDirectories.MyDocuments
             fildiag.Filter = "Angle Cleat Plate Files (*.zenrara)|*.zenrara|All Files (*.*)|*.*"
             If fildiag.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                ' A later Save writes to this path without asking.
+                ' A later Save writes to this path without asking, unless reading failed: ReadFile
+                ' then sets Check_Save back to 0.
                 Check_Save = 1
                 File_Save = fildiag.FileName
                 ReadFile(File_Save)

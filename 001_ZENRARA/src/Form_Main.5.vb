@@ -270,6 +270,7 @@ Partial Public Class Form_Main
 
 		Catch ex As Exception
 			If sr IsNot Nothing Then sr.Close()
+			Check_Save = 0
 			MessageBox.Show("Error on ReadFile : " & ex.Message)
 		End Try
 	End Sub

@@ -361,6 +361,7 @@ Partial Public Class Form_Main
                 Call Panel_Draw(Panel_Drawing.CreateGraphics(), 10, 10)
             End If
         Catch e As Exception
+            Check_Save = 0
             MessageBox.Show("Error on ReadFile : " & e.Message)
         Finally
             If objReader IsNot Nothing Then objReader.Close()

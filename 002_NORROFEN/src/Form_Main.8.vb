@@ -12,7 +12,8 @@ Partial Public Class Form_Main
             fildiag.Filter = "Bending Moment End Plate Files (*.norrofen)|*.norrofen|All Files (*.*)|*.*"
             If fildiag.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim thisFile = fildiag.FileName()
-                ' Set before ReadFile runs, so a later Save writes to this path without asking.
+                ' Set before ReadFile runs, so a later Save writes to this path without asking,
+                ' unless reading failed: ReadFile then sets Check_Save back to 0.
                 Check_Save = 1
                 File_Save = thisFile
                 ReadFile(thisFile)

@@ -391,6 +391,7 @@ Partial Public Class Form_Main
         Catch ex As Exception
             ' Any failure, such as a missing or unreadable file, ends up here. Fields assigned
             ' before the failure keep their new values.
+            Check_Save = 0
             MessageBox.Show("Error on ReadFile : " & ex.Message)
         Finally
             If FSTMem IsNot Nothing Then FSTMem.Close()
