@@ -81,9 +81,9 @@ Partial Public Class Form_Main
                         End If
 
                         Me.Hide()
-                        ' Process.Start does not wait for the solver; the outputs are read after
-                        ' this fixed pause.
-                        Process.Start(Application.StartupPath + "\bin\ZENRARA.bat", Application.StartupPath + "\bin")
+                        ' The solver is waited on until it exits; the outputs are read after that
+                        ' and a further fixed pause.
+                        Process.Start(Application.StartupPath + "\bin\ZENRARA.bat", Application.StartupPath + "\bin").WaitForExit()
                         Thread.Sleep(1000)
                     Catch ex As Exception
                         MessageBox.Show("Error on Process : " + ex.Message)

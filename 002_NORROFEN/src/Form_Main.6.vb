@@ -218,9 +218,9 @@ Partial Public Class Form_Main
                             IO.File.Delete(Application.StartupPath & "\bin\DUMP.out")
                         End If
                         Me.Hide() 'hide this form
-                        ' Process.Start returns without waiting for the batch file; the reads
-                        ' below rely only on the fixed 1.5 s pause.
-                        Process.Start(Application.StartupPath & "\bin\NORROFEN.bat", Application.StartupPath & "\bin")
+                        ' The batch file is waited on until it exits; the reads below follow that
+                        ' and a further 1.5 s pause.
+                        Process.Start(Application.StartupPath & "\bin\NORROFEN.bat", Application.StartupPath & "\bin").WaitForExit()
                         Threading.Thread.Sleep(1500)
                     Catch ex1 As Exception
                         MessageBox.Show("Error on Process : " & ex1.Message)

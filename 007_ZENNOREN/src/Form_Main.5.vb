@@ -74,8 +74,9 @@ Partial Public Class Form_Main
                             File.Delete(Application.StartupPath & "\bin\DUMP.out")
                         End If
                         Me.Hide()
-                        ' Process.Start does not wait; the outputs are read after a fixed pause.
-                        System.Diagnostics.Process.Start(Application.StartupPath & "\bin\ZENNOREN.bat", Application.StartupPath & "\bin")
+                        ' The solver is waited on until it exits; the outputs are read after that
+                        ' and a fixed pause.
+                        System.Diagnostics.Process.Start(Application.StartupPath & "\bin\ZENNOREN.bat", Application.StartupPath & "\bin").WaitForExit()
                         Threading.Thread.Sleep(500)
                     Catch ex As Exception
                         MessageBox.Show("Error on Process : " & ex.Message)
