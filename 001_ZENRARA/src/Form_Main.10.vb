@@ -31,9 +31,9 @@ Partial Public Class Form_Main
         ElseIf TabControl.SelectedIndex = 2 Then
             ' The solver runs only when FillAllData returns True.
             If FillAllData(TabControl.SelectedIndex) = True Then
-                Dim streamw As StreamWriter
+                Dim streamw As StreamWriter = Nothing
                 Dim stream1 As StreamReader
-                Dim stream2 As StreamReader
+                Dim stream2 As StreamReader = Nothing
                 Try
                     ' input.dat: two heading lines, then each keyword line followed by its value
                     ' lines with fields separated by single spaces.
@@ -165,6 +165,13 @@ Partial Public Class Form_Main
                 Catch ex As Exception
                     Me.Show()
                     MessageBox.Show("Error on Select Design Tab : " + ex.Message)
+                Finally
+                    If streamw IsNot Nothing Then
+                        streamw.Close()
+                    End If
+                    If stream2 IsNot Nothing Then
+                        stream2.Close()
+                    End If
                 End Try
 
             End If

@@ -158,9 +158,11 @@ Partial Public Class Form_Main
             ' The solver runs only when FillAllData accepts the inputs for tab 2.
             If FillAllData(TabControl.SelectedIndex) Then
                 '---Writing Data to input.dat
+                Dim myOutput As IO.StreamWriter = Nothing
+                Dim myReadDump As IO.StreamReader = Nothing
                 Try
                     '------ Write to input.dat -----------------------
-                    Dim myOutput As IO.StreamWriter = New IO.StreamWriter(Application.StartupPath & "\bin\input.dat", False)
+                    myOutput = New IO.StreamWriter(Application.StartupPath & "\bin\input.dat", False)
                     ' Section markers and line order make up the solver input; values on a line
                     ' are separated by single spaces.
                     myOutput.WriteLine("DEMONSTRATION EXAMPLE")
@@ -236,7 +238,7 @@ Partial Public Class Form_Main
                     TextBox_RESULT1.Text = String.Empty
                     TextBox_RESULT6.Text = String.Empty
                     '------ Read from dump.out -----------------------
-                    Dim myReadDump As IO.StreamReader = IO.File.OpenText(Application.StartupPath & "\bin\DUMP.out")
+                    myReadDump = IO.File.OpenText(Application.StartupPath & "\bin\DUMP.out")
                     ' DUMP.out is read by fixed layout: skip 6 lines, then fields 15 characters
                     ' wide. A shorter line makes Substring throw.
                     For lineread As Integer = 1 To 6
@@ -359,6 +361,13 @@ Partial Public Class Form_Main
                     ' Any parse or file error in the run lands here, after some result boxes may
                     ' already have been cleared.
                     MessageBox.Show("Error on Select Design Tab : " & ex.Message)
+                Finally
+                    If Not myOutput Is Nothing Then
+                        myOutput.Close()
+                    End If
+                    If Not myReadDump Is Nothing Then
+                        myReadDump.Close()
+                    End If
                 End Try
             End If
             'After Change pages

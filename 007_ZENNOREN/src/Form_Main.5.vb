@@ -140,6 +140,13 @@ Partial Public Class Form_Main
                 Catch ex2 As Exception
                     Me.Show()
                     MessageBox.Show("Error on Select Design Tab : " & ex2.Message)
+                Finally
+                    If Not fo Is Nothing Then
+                        fo.Close()
+                    End If
+                    If Not f1 Is Nothing Then
+                        f1.Close()
+                    End If
                 End Try
             End If
 
