@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Threading
+Imports System.Globalization
 
 Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
@@ -100,18 +101,18 @@ Partial Public Class Form_Main
 
                     ' DUMP.out is read as fixed-width fields 15 characters wide, line by line.
                     stream2 = File.OpenText(Application.StartupPath + "\bin\DUMP.out")
-                    TextBox_RESULT1.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT1.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     stream2.ReadLine()
-                    TextBox_RESULT2.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT3.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT4.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT5.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT6.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT7.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT8.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT2.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT3.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT4.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT5.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT6.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT7.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT8.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     ' The slip line is read only when the slip option was written as 1.
                     If CheckBox_OPTSC.Checked = True Then
-                        TextBox_Result9.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15)), 2).ToString("#0.00")
+                        TextBox_Result9.Text = Math.Round(Double.Parse(stream2.ReadLine().Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     Else
                         TextBox_Result9.Text = (0).ToString("#0.00")
                         boxes.Remove(TextBox_Result9)

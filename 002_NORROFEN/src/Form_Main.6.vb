@@ -1,4 +1,5 @@
 Imports System.IO
+Imports System.Globalization
 
 
 Partial Public Class Form_Main
@@ -246,17 +247,17 @@ Partial Public Class Form_Main
                     Next
                     Dim tempstr As String
                     tempstr = myReadDump.ReadLine
-                    TextBox_RESULT6.Text = Math.Round(Double.Parse(tempstr.Substring(45, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT7.Text = Math.Round(Double.Parse(tempstr.Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT8.Text = Math.Round(Double.Parse(myReadDump.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT6.Text = Math.Round(Double.Parse(tempstr.Substring(45, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT7.Text = Math.Round(Double.Parse(tempstr.Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT8.Text = Math.Round(Double.Parse(myReadDump.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     tempstr = myReadDump.ReadLine
-                    TextBox_RESULT1.Text = Math.Round(Double.Parse(tempstr.Substring(30, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT1.Text = Math.Round(Double.Parse(tempstr.Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     For lineread As Integer = 1 To 5
 
                         myReadDump.ReadLine()
                     Next
                     If CheckBox_OPTSC.Checked Then
-                        TextBox_Result9.Text = Math.Round(Double.Parse(myReadDump.ReadLine.Substring(45, 15)), 2).ToString("#0.00")
+                        TextBox_Result9.Text = Math.Round(Double.Parse(myReadDump.ReadLine.Substring(45, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     Else
                         TextBox_Result9.Text = 0
                     End If

@@ -2,6 +2,7 @@ Imports System.Drawing.Drawing2D
 Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Globalization
 
 Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
@@ -149,22 +150,22 @@ Partial Public Class Form_Main
                     f1 = File.OpenText(Application.StartupPath & "\bin\DUMP.out")
                     ' Each ratio is rounded to two decimals and formatted with "#0.00", so 0.5
                     ' shows as 0.50.
-                    TextBox_RESULT1.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(30, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT1.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     f1.ReadLine()
-                    TextBox_RESULT2.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT3.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT4.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT5.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
-                    f1.ReadLine()
-                    f1.ReadLine()
+                    TextBox_RESULT2.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT3.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT4.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT5.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     f1.ReadLine()
                     f1.ReadLine()
                     f1.ReadLine()
                     f1.ReadLine()
-                    TextBox_RESULT6.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(30, 15)), 2).ToString("#0.00")
+                    f1.ReadLine()
+                    f1.ReadLine()
+                    TextBox_RESULT6.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(30, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     f1.ReadLine()
                     If CheckBox_OPTSC.Checked = True Then
-                        TextBox_RESULT7.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15)), 2).ToString("#0.00")
+                        TextBox_RESULT7.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(15, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     Else
                         TextBox_RESULT7.Text = 0
                     End If

@@ -1,5 +1,6 @@
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Globalization
 
 Partial Public Class Form_Main
     Inherits System.Windows.Forms.Form
@@ -92,9 +93,9 @@ Partial Public Class Form_Main
 
                     ' DUMP.out: one ratio a line, in the first 15-character field.
                     f1 = File.OpenText(Application.StartupPath & "\bin\DUMP.out")
-                    TextBox_RESULT1.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT2.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
-                    TextBox_RESULT3.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15)), 2).ToString("#0.00")
+                    TextBox_RESULT1.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT2.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
+                    TextBox_RESULT3.Text = Math.Round(Double.Parse(f1.ReadLine.Substring(0, 15), CultureInfo.InvariantCulture), 2).ToString("#0.00")
                     f1.Close()
 
                     'Show Pass/Fail
