@@ -109,8 +109,11 @@ Partial Public Class Form_Main
         PrintDialog.Document = PrintDocument
         If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FiletoPrint = New IO.StreamReader(Application.StartupPath & "\bin\ZENRARA.out")
-            PrintDocument.Print()
-            FiletoPrint.Close()
+            Try
+                PrintDocument.Print()
+            Finally
+                FiletoPrint.Close()
+            End Try
         End If
     End Sub
 
@@ -255,6 +258,11 @@ Partial Public Class Form_Main
 
         Catch Excpt As Exception
             MessageBox.Show("Error on PrintPage : " & Excpt.Message)
+        Finally
+            TitleFont.Dispose()
+            TitleFont2.Dispose()
+            TitleFont3.Dispose()
+            HeadFont.Dispose()
         End Try
 
     End Sub

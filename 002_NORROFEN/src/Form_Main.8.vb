@@ -226,8 +226,11 @@ Partial Public Class Form_Main
         PrintDialog.Document = PrintDocument
         If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FiletoPrint = New IO.StreamReader(Application.StartupPath & "\bin\NORROFEN.out")
-            PrintDocument.Print()
-            FiletoPrint.Close()
+            Try
+                PrintDocument.Print()
+            Finally
+                FiletoPrint.Close()
+            End Try
         End If
     End Sub
 
@@ -374,6 +377,11 @@ Partial Public Class Form_Main
 
         Catch Excpt As Exception
             MessageBox.Show("Error on PrintPage : " & Excpt.Message)
+        Finally
+            Bit_one.Dispose()
+            TitleFont.Dispose()
+            TitleFont2.Dispose()
+            HeadFont.Dispose()
         End Try
 
     End Sub

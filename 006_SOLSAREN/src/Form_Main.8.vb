@@ -96,8 +96,11 @@ Partial Public Class Form_Main
         PrintDialog.Document = PrintDocument
         If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FiletoPrint = New IO.StreamReader(Application.StartupPath & "\bin\SOLSAREN.out")
-            PrintDocument.Print()
-            FiletoPrint.Close()
+            Try
+                PrintDocument.Print()
+            Finally
+                FiletoPrint.Close()
+            End Try
         End If
     End Sub
 
@@ -261,6 +264,12 @@ Partial Public Class Form_Main
 
         Catch Excpt As Exception
             MessageBox.Show("Error on PrintPage : " & Excpt.Message)
+        Finally
+            Bit_one.Dispose()
+            TitleFont.Dispose()
+            TitleFont2.Dispose()
+            TitleFont3.Dispose()
+            HeadFont.Dispose()
         End Try
 
     End Sub

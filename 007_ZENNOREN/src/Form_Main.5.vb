@@ -465,8 +465,11 @@ Partial Public Class Form_Main
         PrintDialog.Document = PrintDocument
         If PrintDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             FiletoPrint = New IO.StreamReader(Application.StartupPath & "\bin\ZENNOREN.out")
-            PrintDocument.Print()
-            FiletoPrint.Close()
+            Try
+                PrintDocument.Print()
+            Finally
+                FiletoPrint.Close()
+            End Try
         End If
     End Sub
 

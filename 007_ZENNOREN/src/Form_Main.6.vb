@@ -213,6 +213,11 @@ Partial Public Class Form_Main
 
         Catch Excpt As Exception
             MessageBox.Show("Error on PrintPage : " & Excpt.Message)
+        Finally
+            TitleFont.Dispose()
+            TitleFont2.Dispose()
+            TitleFont3.Dispose()
+            HeadFont.Dispose()
         End Try
 
     End Sub
