@@ -137,7 +137,7 @@ Partial Public Class Form_Main
                     Next
                 Next
             Else
-                If TextBox_RESULT1.Text >= 0.5 Or TextBox_Result9.Text > 0.5 Then
+                If TextBox_RESULT1.Text >= 0.5 Or TextBox_Result9.Text >= 0.5 Then
                     For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text)
                         For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text)
                             MyGraphics.FillEllipse(Brushes.Yellow, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))

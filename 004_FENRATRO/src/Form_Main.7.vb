@@ -101,10 +101,9 @@ Partial Public Class Form_Main
       'Frontstege cleat
       If TextBox_RESULT2.Text > 0.9 Or TextBox_RESULT3.Text > 0.9 Or TextBox_RESULT7.Text > 0.9 Or TextBox_RESULT8.Text > 0.9 Then
         ' Or does not short-circuit, so every result box in the test is parsed and any empty or
-        ' non-numeric one throws. Red wins over yellow. RESULT7 and RESULT8 need more than 0.5 for
-        ' yellow, so an exact 0.5 in those alone stays green.
+        ' non-numeric one throws. Red wins over yellow.
         MyGraphics.FillRectangle(Brushes.Red, xPosi + sx + a1, yPosi + 50, L_cleat_frontplate, Flange_Width)
-      ElseIf TextBox_RESULT2.Text >= 0.5 Or TextBox_RESULT3.Text >= 0.5 Or TextBox_RESULT7.Text > 0.5 Or TextBox_RESULT8.Text > 0.5 Then
+      ElseIf TextBox_RESULT2.Text >= 0.5 Or TextBox_RESULT3.Text >= 0.5 Or TextBox_RESULT7.Text >= 0.5 Or TextBox_RESULT8.Text >= 0.5 Then
         MyGraphics.FillRectangle(Brushes.Yellow, xPosi + sx + a1, yPosi + 50, L_cleat_frontplate, Flange_Width)
       Else : MyGraphics.FillRectangle(Brushes.Lime, xPosi + sx + a1, yPosi + 50, L_cleat_frontplate, Flange_Width)
       End If
@@ -130,7 +129,7 @@ Partial Public Class Form_Main
 
           Next
         Next
-      ElseIf TextBox_RESULT1.Text >= 0.5 Or TextBox_RESULT11.Text > 0.5 Then
+      ElseIf TextBox_RESULT1.Text >= 0.5 Or TextBox_RESULT11.Text >= 0.5 Then
         For k As Integer = 1 To TextBox_BOLT2.Text
           For j As Integer = 1 To TextBox_BOLT3.Text
             MyGraphics.FillEllipse(Brushes.Yellow, xPosi + sx + a1 + b + (j - 1) * dx2, yPosi + 50 + (Flange_Width - Cleat_y) / 2 + b + (k - 1) * dx2 - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))
@@ -364,7 +363,7 @@ Partial Public Class Form_Main
       If TextBox_RESULT2.Text > 0.9 Or TextBox_RESULT3.Text > 0.9 Or TextBox_RESULT7.Text > 0.9 Or TextBox_RESULT8.Text > 0.9 Then
         ' The front plate band is w wide and centred in Flange_z.
         MyGraphics.FillRectangle(Brushes.Red, xPosi + sx + a1, yPosi + 50 + Flange_z / 2 - w / 2, L_cleat_frontplate, w)
-      ElseIf TextBox_RESULT2.Text >= 0.5 Or TextBox_RESULT3.Text >= 0.5 Or TextBox_RESULT7.Text > 0.5 Or TextBox_RESULT8.Text > 0.5 Then
+      ElseIf TextBox_RESULT2.Text >= 0.5 Or TextBox_RESULT3.Text >= 0.5 Or TextBox_RESULT7.Text >= 0.5 Or TextBox_RESULT8.Text >= 0.5 Then
         MyGraphics.FillRectangle(Brushes.Yellow, xPosi + sx + a1, yPosi + 50 + Flange_z / 2 - w / 2, L_cleat_frontplate, w)
 
       Else : MyGraphics.FillRectangle(Brushes.Lime, xPosi + sx + a1, yPosi + 50 + Flange_z / 2 - w / 2, L_cleat_frontplate, w)

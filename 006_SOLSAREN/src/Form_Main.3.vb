@@ -104,8 +104,7 @@ Partial Public Class Form_Main
                     MyGraphics.FillEllipse(Brushes.Red, xLoc + Offset_width + x + y + (n_hor - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), yLoc + 50 + (Width - Cleat_y) / 2 + y + (n_vert - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))
                 Next : Next
         Else
-            ' RESULT1 turns yellow at 0.5 and above, but RESULT7 only above 0.5.
-            If CDbl(TextBox_RESULT1.Text) >= 0.5 Or CDbl(TextBox_RESULT7.Text) > 0.5 Then
+            If CDbl(TextBox_RESULT1.Text) >= 0.5 Or CDbl(TextBox_RESULT7.Text) >= 0.5 Then
                 For n_vert = 1 To CInt(TextBox_BOLT2.Text) : For n_hor = 1 To CInt(TextBox_BOLT3.Text)
                         MyGraphics.FillEllipse(Brushes.Yellow, xLoc + Offset_width + x + y + (n_hor - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), yLoc + 50 + (Width - Cleat_y) / 2 + y + (n_vert - 1) * hole_step - CInt(TextBox_BOLT4.Text / 4), CInt(TextBox_BOLT4.Text / 2), CInt(TextBox_BOLT4.Text / 2))
                     Next : Next
