@@ -192,7 +192,7 @@ Partial Public Class Form_Main
             Next Gap
             '繪製螺栓間距dis3
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y)
-            MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + CInt((Beam_height - Cleat_y) / 2), Beam_x + Beam_y + Cleat_x + 40 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
+            MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 40 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2, Beam_x + Beam_y + Cleat_x + 40 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 40 - 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
             MyGraphics.DrawLine(BPenLine, Beam_x + Beam_y + Cleat_x + 40, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y, Beam_x + Beam_y + Cleat_x + 40 + 2, Beam_y2 + 50 + (Beam_height - Cleat_y) / 2 + Cleat_y - 2)
