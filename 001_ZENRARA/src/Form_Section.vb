@@ -78,7 +78,9 @@ Public Class Form_Section
 
         ' Redraw only after re-enabling the main form.
         If Form_Main.CanDraw Then
-            Form_Main.Panel_Draw(Form_Main.Panel_Drawing.CreateGraphics, 10, 10)
+            Using g As System.Drawing.Graphics = Form_Main.Panel_Drawing.CreateGraphics
+                Form_Main.Panel_Draw(g, 10, 10)
+            End Using
         End If
 
     End Sub

@@ -37,7 +37,11 @@ Public NotInheritable Class Form_About
     ''' </summary>
     Private Sub Form_About_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Form_Main.Enabled = True
-        If Form_Main.CanDraw Then Form_Main.Panel_Draw(Form_Main.Panel_Drawing.CreateGraphics, 10, 10)
+        If Form_Main.CanDraw Then
+            Using g As System.Drawing.Graphics = Form_Main.Panel_Drawing.CreateGraphics
+                Form_Main.Panel_Draw(g, 10, 10)
+            End Using
+        End If
     End Sub
 
 End Class

@@ -21,7 +21,9 @@ Public Class Form_BoltGrade
     Private Sub Form_BoltGrade_FormClosing(sender As System.Object, e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Form_Main.Enabled = True
         If Form_Main.CanDraw() Then
-            Form_Main.Panel_Draw(Form_Main.Panel_Drawing.CreateGraphics(), 10, 10)
+            Using g As System.Drawing.Graphics = Form_Main.Panel_Drawing.CreateGraphics
+                Form_Main.Panel_Draw(g, 10, 10)
+            End Using
         End If
     End Sub
 End Class

@@ -33,7 +33,9 @@ Public Class Form_BeamGrade
         ' Re-enables the main form disabled in Load.
         Form_Main.Enabled = True
         If Form_Main.CanDraw Then
-            Form_Main.Panel_Draw(Form_Main.Panel_Drawing.CreateGraphics, 10, 10)
+            Using g As System.Drawing.Graphics = Form_Main.Panel_Drawing.CreateGraphics
+                Form_Main.Panel_Draw(g, 10, 10)
+            End Using
         End If
     End Sub
     
