@@ -51,6 +51,7 @@ Partial Public Class Form_Main
         myImage = New Bitmap(Me.Panel_Drawing.Width, Me.Panel_Drawing.Height, MyGraphics)
         Dim pen1 As New Pen(Color.Black, 1)
         pen1.DashStyle = Drawing2D.DashStyle.Dash
+        Dim LabelFont As New Font("Courier New", 8)
 
         ' The cleat width is StxL, then one StxR before the first bolt column, then the pitches,
         ' then one StxR after the last column. With StxL 40, three columns, Lx 60 and StxR 30 this
@@ -193,20 +194,20 @@ Partial Public Class Form_Main
             ' Each label is placed 8 left of the span midpoint and 15 above the dimension line at
             ' y_Start + 40. At 8-point Courier New this roughly centres short numbers over their
             ' span.
-            MyGraphics.DrawString(TextBox_DIST1.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL / 2 - 8, y_Start + 25)
+            MyGraphics.DrawString(TextBox_DIST1.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL / 2 - 8, y_Start + 25)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR, y_Start + 40)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL, y_Start + 40, x_Start + myOFFSET_x + StxL + 2, y_Start + 40 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL, y_Start + 40, x_Start + myOFFSET_x + StxL + 2, y_Start + 40 - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL + StxR, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR - 2, y_Start + 40 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL + StxR, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR - 2, y_Start + 40 - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL + StxR / 2 - 8, y_Start + 25)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL + StxR / 2 - 8, y_Start + 25)
             ' Cleat distance & bolt distance
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x - StxR, y_Start + 40, x_Start + myOFFSET_x + Cleat_x, y_Start + 40)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x - StxR, y_Start + 40, x_Start + myOFFSET_x + Cleat_x - StxR + 2, y_Start + 40 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x - StxR, y_Start + 40, x_Start + myOFFSET_x + Cleat_x - StxR + 2, y_Start + 40 - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x, y_Start + 40, x_Start + myOFFSET_x + Cleat_x - 2, y_Start + 40 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x, y_Start + 40, x_Start + myOFFSET_x + Cleat_x - 2, y_Start + 40 - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x - StxR / 2 - 8, y_Start + 25)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x - StxR / 2 - 8, y_Start + 25)
             ' Pitch dimensions span the gaps between columns, so there is one fewer than the
             ' column count. A single column draws none.
             For iBOLT_COL = 1 To CInt(TextBox_BOLT3.Text) - 1
@@ -215,7 +216,7 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx + 2, y_Start + 40 - 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL + StxR + iBOLT_COL * Lx, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR + iBOLT_COL * Lx - 2, y_Start + 40 + 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + StxL + StxR + iBOLT_COL * Lx, y_Start + 40, x_Start + myOFFSET_x + StxL + StxR + iBOLT_COL * Lx - 2, y_Start + 40 - 2)
-                MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx + Lx / 2 - 8, y_Start + 25)
+                MyGraphics.DrawString(TextBox_DIST3.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + StxL + StxR + (iBOLT_COL - 1) * Lx + Lx / 2 - 8, y_Start + 25)
             Next
 
             '-------------------------------------Vert
@@ -227,20 +228,20 @@ Partial Public Class Form_Main
             ' Cleat_x is a Single passed where text is expected, so it is converted with the
             ' current culture. The label sits 15 above its dimension line, which lies 20 below the
             ' member.
-            MyGraphics.DrawString(Cleat_x, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x / 2 - 8, y_Start + 50 + ELECTF + 5)
+            MyGraphics.DrawString(Cleat_x, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x / 2 - 8, y_Start + 50 + ELECTF + 5)
             ' CLEAT Distance top and bottom
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 15 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR, x_Start + myOFFSET_x + Cleat_x + 15 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR / 2 - 8)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR / 2 - 8)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR, x_Start + myOFFSET_x + Cleat_x + 15 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y, x_Start + myOFFSET_x + Cleat_x + 15 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - 2)
-            MyGraphics.DrawString(TextBox_DIST2.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR / 2 - 8)
+            MyGraphics.DrawString(TextBox_DIST2.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - StxR / 2 - 8)
             ' There is one pitch dimension per gap between rows, so a single row draws none.
             For iBOLT_ROW = 1 To CInt(TextBox_BOLT2.Text) - 1
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx)
@@ -248,14 +249,14 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx, x_Start + myOFFSET_x + Cleat_x + 15 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx - 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx, x_Start + myOFFSET_x + Cleat_x + 15 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx - 2)
-                MyGraphics.DrawString(TextBox_DIST3.Text, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + Lx / 2 - 8)
+                MyGraphics.DrawString(TextBox_DIST3.Text, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 20, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + Lx / 2 - 8)
             Next
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 40 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2, x_Start + myOFFSET_x + Cleat_x + 40 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y, x_Start + myOFFSET_x + Cleat_x + 40 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + myOFFSET_x + Cleat_x + 40, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y, x_Start + myOFFSET_x + Cleat_x + 40 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y - 2)
-            MyGraphics.DrawString(Cleat_y, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 45, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y / 2 - 8)
+            MyGraphics.DrawString(Cleat_y, LabelFont, Brushes.MidnightBlue, x_Start + myOFFSET_x + Cleat_x + 45, y_Start + 50 + (ELECTF - Cleat_y) / 2 + Cleat_y / 2 - 8)
         End If
 
         ' The section is built from two plates StImin thick and ELEC_backing wide, at the top and
@@ -417,7 +418,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, x_Start, y_Start + 40, x_Start + 2, y_Start + 40 - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing, CInt(y_Start + 40), x_Start + ELEC_backing - 2, CInt(y_Start + 40 - 2))
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing, CInt(y_Start + 40), x_Start + ELEC_backing - 2, CInt(y_Start + 40 + 2))
-            MyGraphics.DrawString(ELEC_backing, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + ELEC_backing / 2 - 8, CInt(y_Start + 25))
+            MyGraphics.DrawString(ELEC_backing, LabelFont, Brushes.MidnightBlue, x_Start + ELEC_backing / 2 - 8, CInt(y_Start + 25))
 
             'end Flange
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 40, CInt(y_Start + 50), x_Start + ELEC_backing + 40, y_Start + ELECTF + 50)
@@ -425,7 +426,7 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 40, CInt(y_Start + 50), x_Start + ELEC_backing + 40 - 2, CInt(y_Start + 50 + 2))
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 40, y_Start + ELECTF + 50, x_Start + ELEC_backing + 40 + 2, y_Start + ELECTF + 50 - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 40, y_Start + ELECTF + 50, x_Start + ELEC_backing + 40 - 2, y_Start + ELECTF + 50 - 2)
-            MyGraphics.DrawString(ELECTF, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + ELEC_backing + 50, y_Start + ELECTF / 2 + 50 - 6)
+            MyGraphics.DrawString(ELECTF, LabelFont, Brushes.MidnightBlue, x_Start + ELEC_backing + 50, y_Start + ELECTF / 2 + 50 - 6)
 
             ' This dimension column stands 10 right of the member. It carries the cleat height
             ' with ticks at both ends, marks the StxR edge distances at top and bottom, and the
@@ -437,10 +438,10 @@ Partial Public Class Form_Main
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF + Cleat_y) / 2, x_Start + ELEC_backing + 10 - 2, y_Start + 50 + (ELECTF + Cleat_y) / 2 - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR, x_Start + ELEC_backing + 10 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR - 2)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR, x_Start + ELEC_backing + 10 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + (StxR) - 2)
-            MyGraphics.DrawString(StxR, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + ELEC_backing + 15, CInt(y_Start + 50) + (ELECTF - Cleat_y) / 2 + (StxR) / 2 - 6)
+            MyGraphics.DrawString(StxR, LabelFont, Brushes.MidnightBlue, x_Start + ELEC_backing + 15, CInt(y_Start + 50) + (ELECTF - Cleat_y) / 2 + (StxR) / 2 - 6)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF + Cleat_y) / 2 - StxR, x_Start + ELEC_backing + 10 + 2, y_Start + 50 + (ELECTF + Cleat_y) / 2 - StxR + 2)
             MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF + Cleat_y) / 2 - StxR, x_Start + ELEC_backing + 10 - 2, y_Start + 50 + (ELECTF + Cleat_y) / 2 - StxR + 2)
-            MyGraphics.DrawString(StxR, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + ELEC_backing + 15, CInt(y_Start + 50) + (ELECTF + Cleat_y) / 2 - StxR / 2 - 6)
+            MyGraphics.DrawString(StxR, LabelFont, Brushes.MidnightBlue, x_Start + ELEC_backing + 15, CInt(y_Start + 50) + (ELECTF + Cleat_y) / 2 - StxR / 2 - 6)
 
             ' There is one pitch mark per gap between rows, each labelled with Lx.
             For iBOLT_ROW = 1 To (CInt(TextBox_BOLT2.Text) - 1)
@@ -448,9 +449,12 @@ Partial Public Class Form_Main
                 MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx, x_Start + ELEC_backing + 10 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx, x_Start + ELEC_backing + 10 + 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx - 2)
                 MyGraphics.DrawLine(BPenLine, x_Start + ELEC_backing + 10, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx, x_Start + ELEC_backing + 10 - 2, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + iBOLT_ROW * Lx - 2)
-                MyGraphics.DrawString(Lx, New Font("Courier New", 8), Brushes.MidnightBlue, x_Start + ELEC_backing + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + Lx / 2 - 6)
+                MyGraphics.DrawString(Lx, LabelFont, Brushes.MidnightBlue, x_Start + ELEC_backing + 15, y_Start + 50 + (ELECTF - Cleat_y) / 2 + StxR + (iBOLT_ROW - 1) * Lx + Lx / 2 - 6)
             Next
 
         End If
+        LabelFont.Dispose()
+        pen1.Dispose()
+        myImage.Dispose()
     End Sub
 End Class
