@@ -18,6 +18,7 @@ Partial Public Class Form_Main
         Dim Sz As SizeF
 
         Dim g As System.Drawing.Graphics = Nothing
+        Dim LabelFont As Font = Nothing
         Dim DXF_CellText As String
         Dim DXF_CellValues() As String
         Dim DXF_DrawFile As System.IO.StreamWriter
@@ -45,6 +46,7 @@ Partial Public Class Form_Main
             ' Used only to measure label widths with an 8-point font, so labels can be roughly
             ' centred on their dimension lines.
             g = CreateGraphics()
+            LabelFont = New Font("Courier New", 8)
 
             Cleat_x = Dist_Post + (Dist_BoltLinesX - 1) * Dist_BoltSpacing + 2 * Dist_Cleat_Center
             Cleat_y = (Dist_BoltLinesY - 1) * Dist_BoltSpacing + 2 * Dist_Cleat_Center
@@ -109,28 +111,28 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + ncellHigh, yPos + 40, 0, xPos + ncellHigh + 2, yPos + 40 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post, yPos + 40, 0, xPos + ncellHigh + Dist_Post - 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post, yPos + 40, 0, xPos + ncellHigh + Dist_Post - 2, yPos + 40 - 2, 0)
-            Sz = g.MeasureString(Dist_Post, New Font("Courier New", 8))
+            Sz = g.MeasureString(Dist_Post, LabelFont)
             ' Labels sit 15 lower in y than the dimension line. The offset uses a quarter of the
             ' measured screen width, so centring is approximate. The text height is the font size,
             ' 8.
-            Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_Post)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post / 2 - Sz.Width / 4, yPos + 25, 0, LabelFont.Size, Dist_Post)
             'Dist. post to bolt Right
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center, yPos + 40, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post, yPos + 40, 0, xPos + ncellHigh + Dist_Post + 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post, yPos + 40, 0, xPos + ncellHigh + Dist_Post + 2, yPos + 40 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center - 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center - 2, yPos + 40 - 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, LabelFont.Size, Dist_Cleat_Center)
             'Dist. between Cleats (x direction)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center, yPos + 40, 0, xPos + ncellHigh + Cleat_x, yPos + 40, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center, yPos + 40, 0, xPos + ncellHigh + Cleat_x - Dist_Cleat_Center + 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center, yPos + 40, 0, xPos + ncellHigh + Cleat_x - Dist_Cleat_Center + 2, yPos + 40 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 40, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 40, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 40 - 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
             ' Like its line above, this label's x is measured from the post face.
-            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x - Dist_Cleat_Center / 2 - Sz.Width / 4, yPos + 25, 0, LabelFont.Size, Dist_Cleat_Center)
             'Dist. between Bolts (x direction)
             ix = 1
             ' One dimension per gap between bolt lines, so n lines give n - 1 labels. A single
@@ -141,8 +143,8 @@ Partial Public Class Form_Main
                 Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + (ix - 1) * Dist_BoltSpacing, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + (ix - 1) * Dist_BoltSpacing + 2, yPos + 40 - 2, 0)
                 Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + ix * Dist_BoltSpacing, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + ix * Dist_BoltSpacing - 2, yPos + 40 + 2, 0)
                 Call DXF_Line("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + ix * Dist_BoltSpacing, yPos + 40, 0, xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + ix * Dist_BoltSpacing - 2, yPos + 40 - 2, 0)
-                Sz = g.MeasureString(Dist_BoltSpacing, New Font("Courier New", 8))
-                Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + (ix - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dist_BoltSpacing)
+                Sz = g.MeasureString(Dist_BoltSpacing, LabelFont)
+                Call DXF_Text("Dimension", xPos + ncellHigh + Dist_Post + Dist_Cleat_Center + (ix - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, yPos + 25, 0, LabelFont.Size, Dist_BoltSpacing)
                 ix = ix + 1
             Loop
             'Dist. between Cleats (y direction)
@@ -151,8 +153,8 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + ncellHigh, yPos + 50 + Dim_PostToCleat + 20, 0, xPos + ncellHigh + 2, yPos + 50 + Dim_PostToCleat + 20 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 50 + Dim_PostToCleat + 20, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 50 + Dim_PostToCleat + 20 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x, yPos + 50 + Dim_PostToCleat + 20, 0, xPos + ncellHigh + Cleat_x - 2, yPos + 50 + Dim_PostToCleat + 20 - 2, 0)
-            Sz = g.MeasureString(Cleat_x, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x / 2 - Sz.Width / 4, yPos + 50 + Dim_PostToCleat + 5, 0, New Font("Courier New", 8).Size, Cleat_x)
+            Sz = g.MeasureString(Cleat_x, LabelFont)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x / 2 - Sz.Width / 4, yPos + 50 + Dim_PostToCleat + 5, 0, LabelFont.Size, Cleat_x)
             ' The vertical chain at 15 past the cleat end shows the top margin, the bottom margin
             ' and each row gap. Together they add up to Cleat_y.
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center, 0)
@@ -160,15 +162,15 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center, 0, xPos + ncellHigh + Cleat_x + 15 - 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center - 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_Cleat_Center)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center, 0, xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center, 0, xPos + ncellHigh + Cleat_x + 15 - 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 15 - 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_Cleat_Center)
             iy = 1
             ' Draws row gaps only, one fewer than the number of rows.
             Do While iy < Dist_BoltLinesY
@@ -177,8 +179,8 @@ Partial Public Class Form_Main
                 Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + 2, 0)
                 Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing, 0, xPos + ncellHigh + Cleat_x + 15 - 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing - 2, 0)
                 Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing, 0, xPos + ncellHigh + Cleat_x + 15 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing - 2, 0)
-                Sz = g.MeasureString(Dist_BoltSpacing, New Font("Courier New", 8))
-                Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_BoltSpacing)
+                Sz = g.MeasureString(Dist_BoltSpacing, LabelFont)
+                Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 20, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_BoltSpacing)
                 iy = iy + 1
             Loop
             'Cleat thickness
@@ -187,10 +189,10 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 40, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 40 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 40, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 40 - 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - 2, 0)
             Call DXF_Line("Dimension", xPos + ncellHigh + Cleat_x + 40, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0, xPos + ncellHigh + Cleat_x + 40 + 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - 2, 0)
-            Sz = g.MeasureString(Cleat_y, New Font("Courier New", 8))
+            Sz = g.MeasureString(Cleat_y, LabelFont)
             ' The text is not rotated. Its y is shifted by the measured width, as on the other
             ' vertical labels.
-            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 45, yPos + 50 + Dim_PostToCleat / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Cleat_y)
+            Call DXF_Text("Dimension", xPos + ncellHigh + Cleat_x + 45, yPos + 50 + Dim_PostToCleat / 2 - Sz.Width / 4, 0, LabelFont.Size, Cleat_y)
             'NOTES
             '--- DXF_Text (TYPE,XPOSN,YPOSN,ROTATION,HEIGHT,VALUE)
             '--- measure string will rtn width,height
@@ -244,16 +246,16 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos, yPos + 40, 0, xPos + 2, yPos + 40 - 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet, yPos + 40, 0, xPos + Dim_OffSet - 2, yPos + 40 + 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet, yPos + 40, 0, xPos + Dim_OffSet - 2, yPos + 40 - 2, 0)
-            Sz = g.MeasureString(Dim_OffSet, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + Dim_OffSet / 2 - Sz.Width / 4, yPos + 25, 0, New Font("Courier New", 8).Size, Dim_OffSet)
+            Sz = g.MeasureString(Dim_OffSet, LabelFont)
+            Call DXF_Text("Dimension", xPos + Dim_OffSet / 2 - Sz.Width / 4, yPos + 25, 0, LabelFont.Size, Dim_OffSet)
             'OffSet of Beam
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 40, yPos + 50, 0, xPos + Dim_OffSet + 40, yPos + Dim_PostToCleat + 50, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 40, yPos + 50, 0, xPos + Dim_OffSet + 40 + 2, yPos + 50 + 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 40, yPos + 50, 0, xPos + Dim_OffSet + 40 - 2, yPos + 50 + 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 40, yPos + Dim_PostToCleat + 50, 0, xPos + Dim_OffSet + 40 + 2, yPos + Dim_PostToCleat + 50 - 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 40, yPos + Dim_PostToCleat + 50, 0, xPos + Dim_OffSet + 40 - 2, yPos + Dim_PostToCleat + 50 - 2, 0)
-            Sz = g.MeasureString(Dim_PostToCleat, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + Dim_OffSet + 50, yPos + Dim_PostToCleat / 2 + 50 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dim_PostToCleat)
+            Sz = g.MeasureString(Dim_PostToCleat, LabelFont)
+            Call DXF_Text("Dimension", xPos + Dim_OffSet + 50, yPos + Dim_PostToCleat / 2 + 50 - Sz.Width / 4, 0, LabelFont.Size, Dim_PostToCleat)
             ' This one line covers the whole cleat height. The margin and row marks that follow
             ' add only arrowheads and labels, which fall on it.
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2, 0, xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0)
@@ -264,12 +266,12 @@ Partial Public Class Form_Main
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2, 0, xPos + Dim_OffSet + 10 - 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center, 0, xPos + Dim_OffSet + 10 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center - 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center, 0, xPos + Dim_OffSet + 10 - 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center - 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
+            Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_Cleat_Center)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center, 0, xPos + Dim_OffSet + 10 + 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center + 2, 0)
             Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center, 0, xPos + Dim_OffSet + 10 - 2, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center + 2, 0)
-            Sz = g.MeasureString(Dist_Cleat_Center, New Font("Courier New", 8))
-            Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_Cleat_Center)
+            Sz = g.MeasureString(Dist_Cleat_Center, LabelFont)
+            Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat + Cleat_y) / 2 - Dist_Cleat_Center / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_Cleat_Center)
             iy = 1
             ' As on the front view, n rows give n - 1 spacing labels. Each pass adds arrowheads at
             ' both ends of one gap, with no new line.
@@ -278,8 +280,8 @@ Partial Public Class Form_Main
                 Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing, 0, xPos + Dim_OffSet + 10 - 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + 2, 0)
                 Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing, 0, xPos + Dim_OffSet + 10 + 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing - 2, 0)
                 Call DXF_Line("Dimension", xPos + Dim_OffSet + 10, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing, 0, xPos + Dim_OffSet + 10 - 2, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + iy * Dist_BoltSpacing - 2, 0)
-                Sz = g.MeasureString(Dist_BoltSpacing, New Font("Courier New", 8))
-                Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, 0, New Font("Courier New", 8).Size, Dist_BoltSpacing)
+                Sz = g.MeasureString(Dist_BoltSpacing, LabelFont)
+                Call DXF_Text("Dimension", xPos + Dim_OffSet + 15, yPos + 50 + (Dim_PostToCleat - Cleat_y) / 2 + Dist_Cleat_Center + (iy - 1) * Dist_BoltSpacing + Dist_BoltSpacing / 2 - Sz.Width / 4, 0, LabelFont.Size, Dist_BoltSpacing)
                 iy = iy + 1
             Loop
 
@@ -307,6 +309,7 @@ Partial Public Class Form_Main
             MessageBox.Show("Error on WriteDXF : " & ex.Message)
         Finally
             If g IsNot Nothing Then g.Dispose()
+            If LabelFont IsNot Nothing Then LabelFont.Dispose()
         End Try
     End Sub
 

@@ -25,6 +25,7 @@ Partial Public Class Form_Main
             ' This Graphics is used only to measure label text; the DXF text height is the 8-point
             ' font size.
             Dim My_Graphics As Graphics = CreateGraphics()
+            Dim Label_Font As New Font("Courier New", 8)
 
             Cleat_x = CLEAT3
             ' Cleat height is the bolt pitches plus one edge distance above and one below. For
@@ -78,9 +79,9 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2, 0, xPos + Delta_x + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 - 2, 0)
             ' The number is measured as text, and only its height is used, to raise the label by a
             ' quarter of it.
-            Dim My_String_Size As SizeF = My_Graphics.MeasureString(DIST2, New Font("Courier New", 8))
+            Dim My_String_Size As SizeF = My_Graphics.MeasureString(DIST2, Label_Font)
             ' Text
-            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 / 2 - My_String_Size.Height / 4, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 / 2 - My_String_Size.Height / 4, 0, Label_Font.Size, DIST2)
 
             ' Line
             DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2, 0, xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0)
@@ -90,9 +91,9 @@ Partial Public Class Form_Main
             ' Arrow
             DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + Delta_x + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + Delta_x + Cleat_x + 15 - 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
-            My_String_Size = My_Graphics.MeasureString(DIST2, New Font("Courier New", 8))
+            My_String_Size = My_Graphics.MeasureString(DIST2, Label_Font)
             ' Text
-            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2 / 2 - My_String_Size.Height / 4, 0, New Font("Courier New", 8).Size, DIST2)
+            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 + Cleat_y) / 2 - DIST2 / 2 - My_String_Size.Height / 4, 0, Label_Font.Size, DIST2)
 
             Dim i As Integer = 1
             ' Draws BOLT2 - 1 pitch dimensions, one between each pair of neighbouring bolts, and
@@ -106,9 +107,9 @@ Partial Public Class Form_Main
                 ' Arrow
                 DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3, 0, xPos + Delta_x + Cleat_x + 15 - 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3 - 2, 0)
                 DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 15, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3, 0, xPos + Delta_x + Cleat_x + 15 + 2, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i) * DIST3 - 2, 0)
-                My_String_Size = My_Graphics.MeasureString(DIST3, New Font("Courier New", 8))
+                My_String_Size = My_Graphics.MeasureString(DIST3, Label_Font)
                 ' Text
-                DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i - 1) * DIST3 + DIST3 / 2 - My_String_Size.Height / 4, 0, New Font("Courier New", 8).Size, DIST3)
+                DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 20, yPos + 50 + (BEAM2 - Cleat_y) / 2 + DIST2 + (i - 1) * DIST3 + DIST3 / 2 - My_String_Size.Height / 4, 0, Label_Font.Size, DIST3)
                 i = i + 1
             End While
 
@@ -122,10 +123,11 @@ Partial Public Class Form_Main
             DXF_Line("Dimension", xPos + Delta_x + Cleat_x + 40, yPos + 50 + (BEAM2 + Cleat_y) / 2, 0, xPos + Delta_x + Cleat_x + 40 + 2, yPos + 50 + (BEAM2 + Cleat_y) / 2 - 2, 0)
             ' The overall cleat height is dimensioned 40 right of the cleat face, clear of the
             ' pitch dimensions at 15, and its label sits at the beam's mid-depth.
-            My_String_Size = My_Graphics.MeasureString(Cleat_y, New Font("Courier New", 8))
+            My_String_Size = My_Graphics.MeasureString(Cleat_y, Label_Font)
             ' Text
-            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 45, yPos + 50 + (BEAM2) / 2 - My_String_Size.Height / 4, 0, New Font("Courier New", 8).Size, Cleat_y)
+            DXF_Text("Dimension", xPos + Delta_x + Cleat_x + 45, yPos + 50 + (BEAM2) / 2 - My_String_Size.Height / 4, 0, Label_Font.Size, Cleat_y)
             My_Graphics.Dispose()
+            Label_Font.Dispose()
 
             ' Section order is fixed: the block section is written before the body, and each
             ' header and footer wraps its own accumulated text.
