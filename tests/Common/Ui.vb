@@ -125,6 +125,25 @@ Public Module Ui
         Return viewer
     End Function
 
+    ''' <summary>
+    ''' Runs a job under a culture that writes decimals with a comma, while the solver bin\NAME.bat
+    ''' first waits the given seconds, as a slow solver does. The script is put back afterwards.
+    ''' </summary>
+    Public Sub SlowSolverDecimalComma(ByVal name As String, ByVal seconds As Integer, ByVal job As Action)
+        Dim bat = IO.Path.Combine(Application.StartupPath, "bin", name & ".bat")
+        Dim script = IO.File.ReadAllText(bat)
+        Dim culture = Thread.CurrentThread.CurrentCulture
+        ' Rewritten in place, the script keeps its run bit; $0 still names it, so it finds its folder.
+        IO.File.WriteAllText(bat, script.Replace("d=$(dirname ""$0"")", "sleep " & seconds & vbLf & "d=$(dirname ""$0"")"))
+        Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            job()
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+            IO.File.WriteAllText(bat, script)
+        End Try
+    End Sub
+
     ''' <summary>A fresh folder for the files that a test writes.</summary>
     Public Function TempFolder() As String
         Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "becond-tests-" & Guid.NewGuid().ToString("N"))

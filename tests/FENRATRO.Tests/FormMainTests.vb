@@ -120,6 +120,13 @@ Public Class FormMainTests
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
         Assert.Equal(20, Member(F, "Transform_x"))
         F.Button_XY2.PerformClick()
+
+        ' A solver slower than the pause before its outputs are read, under a culture with a
+        ' decimal comma, gives the same ratio and verdict.
+        Dim ratio = F.TextBox_RESULT1.Text
+        SlowSolverDecimalComma("FENRATRO", 3, Sub() Assert.Empty(Run()))
+        Assert.Equal(ratio, F.TextBox_RESULT1.Text.Replace(",", "."))
+        Assert.Equal("Passed", F.TextBox_RESULT1_2.Text)
     End Sub
 
     <Fact>
@@ -189,6 +196,16 @@ Public Class FormMainTests
         Assert.Equal(before, boxes.Select(Function(t) t.Text))
         Assert.True(F.CheckBox_OPTSC.Checked)
         Assert.False(F.CheckBox_OPTDEFORM.Checked)
+
+        ' Opened from the menu, a file whose option line does not load is not saved over without
+        ' asking.
+        Dim bad = File_Save
+        Dim lines = File.ReadAllLines(bad)
+        lines(Array.IndexOf(lines, "#OPTI") + 1) = "maybe"
+        File.WriteAllLines(bad, lines)
+        Assert.Contains("Error on ReadFile", Answering(Sub() F.ToolStripMenuItem_Open.PerformClick(), bad).Single())
+        Answering(Sub() F.ToolStripMenuItem_Save.PerformClick(), Path.ChangeExtension(bad, ".2.fenratro"))
+        Assert.Equal(lines, File.ReadAllLines(bad))
     End Sub
 
     <Fact>

@@ -106,6 +106,13 @@ Public Class FormMainTests
         Raise(F.Panel_Result, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
         Assert.Equal(20, Member(F, "Transform_x"))
+
+        ' A solver slower than the pause before its outputs are read, under a culture with a
+        ' decimal comma, gives the same ratio and verdict.
+        Dim ratio = F.TextBox_RESULT1.Text
+        SlowSolverDecimalComma("NORROFEN", 3, Sub() Assert.Empty(Run()))
+        Assert.Equal(ratio, F.TextBox_RESULT1.Text.Replace(",", "."))
+        Assert.Equal("Passed", F.TextBox_RESULT1_2.Text)
     End Sub
 
     <Fact>

@@ -123,6 +123,13 @@ Public Class FormMainTests
         Raise(F.Panel_Result, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 50, 50, 0))
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
         Assert.Equal(20, Member(F, "Transform_x"))
+
+        ' A solver slower than the pause before its outputs are read, under a culture with a
+        ' decimal comma, gives the same ratio and verdict.
+        Dim ratio = F.TextBox_RESULT1.Text
+        SlowSolverDecimalComma("SOLSAREN", 2, Sub() Assert.Empty(Run()))
+        Assert.Equal(ratio, F.TextBox_RESULT1.Text.Replace(",", "."))
+        Assert.Equal("Passed", F.TextBox_RESULT1_2.Text)
     End Sub
 
     <Fact>
@@ -195,6 +202,12 @@ Public Class FormMainTests
         lines(lines.Length - 3) = "maybe"
         File.WriteAllLines(File_Save, lines)
         Assert.Contains("Error on ReadFile", Answering(Sub() Calls(F, "ReadFile", File_Save)).Single())
+
+        ' Opened from the menu, the file that failed to load is not saved over without asking.
+        Dim bad = File_Save
+        Answering(Sub() F.ToolStripMenuItem_Open.PerformClick(), bad)
+        Answering(Sub() F.ToolStripMenuItem_Save.PerformClick(), Path.ChangeExtension(bad, ".2.solsaren"))
+        Assert.Equal(lines, File.ReadAllLines(bad))
     End Sub
 
     <Fact>

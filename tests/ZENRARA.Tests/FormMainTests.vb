@@ -132,6 +132,13 @@ Public Class FormMainTests
         Raise(F.Panel_Result, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 70, 50, 0))
         Assert.Equal(20, Member(F, "Transform_x"))
         F.Button_XY2.PerformClick()
+
+        ' A solver slower than the pause before its outputs are read, under a culture with a
+        ' decimal comma, gives the same ratio and verdict.
+        Dim ratio = F.TextBox_RESULT1.Text
+        SlowSolverDecimalComma("ZENRARA", 2, Sub() Assert.Empty(Run()))
+        Assert.Equal(ratio, F.TextBox_RESULT1.Text.Replace(",", "."))
+        Assert.Equal("Passed", F.TextBox_RESULT1_2.Text)
     End Sub
 
     <Fact>
