@@ -143,8 +143,8 @@ Partial Public Class Form_Main
 
     '--TabPage_Selected----------------------------------------------------------------------------
     Private Sub TabControl_SelectedIndexChanged(sender As Object, e As EventArgs) Handles TabControl.SelectedIndexChanged
-        Dim FileName As String, i, sc, deform As Integer
-        FileName = ""
+        Dim check_msg As String, i, sc, deform As Integer
+        check_msg = ""
         i = 0
         If TabControl.SelectedIndex = 0 Then
             ' Tabs 0 and 3 only pop up a menu and then jump back to tab 1. Setting SelectedIndex
@@ -344,17 +344,17 @@ Partial Public Class Form_Main
                     ' 53.4.
                     If (TextBox_DIST3.Text < 2.67 * TextBox_BOLT4.Text) Then
                         check_spacing = 1
-                        FileName = FileName & "Bolt spacing (c) shall be not less than 2.67 times of bolt diameter" & Environment.NewLine
+                        check_msg = check_msg & "Bolt spacing (c) shall be not less than 2.67 times of bolt diameter" & Environment.NewLine
                     End If
 
                     ' Edge distance must be at least 1.25 diameters, e.g. 25 for a 20 mm bolt.
-                    ' Both warnings are gathered in FileName and shown in one box.
+                    ' Both warnings are gathered in check_msg and shown in one box.
                     If (TextBox_DIST2.Text < 1.25 * TextBox_BOLT4.Text) Then
                         check_spacing = 1
-                        FileName = FileName & "Edge distance (b) shall be not less than 1.25 times of bolt diameter"
+                        check_msg = check_msg & "Edge distance (b) shall be not less than 1.25 times of bolt diameter"
                     End If
                     If (check_spacing = 1) Then
-                        MsgBox(FileName)
+                        MsgBox(check_msg)
 
                     End If
 

@@ -28,8 +28,8 @@ Partial Public Class Form_Main
     ''' </summary>
     Private Sub TabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl.SelectedIndexChanged
 
-        Dim NoName As String
-        NoName = ""
+        Dim check_msg As String
+        check_msg = ""
         Dim idx As Integer
         idx = 0
         Dim i As Integer
@@ -258,22 +258,22 @@ Partial Public Class Form_Main
                     ' BEAM6=10, the limit is 80+140+30+20 = 270.
                     If CDbl(TextBox_BEAM2.Text) < (2 * CDbl(TextBox_DIST2.Text) + (CDbl(TextBox_BOLT2.Text) - 1) * CDbl(TextBox_DIST3.Text) + 2 * CDbl(TextBox_BEAM4.Text) + 2 * CDbl(TextBox_BEAM6.Text)) Then
                         idx = 1
-                        NoName = NoName & "Inappropriate size of inputs" & Environment.NewLine
+                        check_msg = check_msg & "Inappropriate size of inputs" & Environment.NewLine
                     End If
                     ' With bolt diameter BOLT4=20, the spacing must be at least 53.4.
                     If CDbl(TextBox_DIST3.Text) < (2.67 * CDbl(TextBox_BOLT4.Text)) Then
                         idx = 1
-                        NoName = NoName & "Bolt spacing (c) shall be not less than 2.67 times of bolt diameter" & Environment.NewLine
+                        check_msg = check_msg & "Bolt spacing (c) shall be not less than 2.67 times of bolt diameter" & Environment.NewLine
                     End If
                     ' With BOLT4=20, the edge distance must be at least 25.
                     If CDbl(TextBox_DIST2.Text) < (1.25 * CDbl(TextBox_BOLT4.Text)) Then
                         idx = 1
-                        NoName = NoName & "Edge distance (b) shall be not less than 1.25 times of bolt diameter"
+                        check_msg = check_msg & "Edge distance (b) shall be not less than 1.25 times of bolt diameter"
                     End If
                     ' These checks only warn, after the results are already shown. All failing
                     ' messages are collected into one box.
                     If idx = 1 Then
-                        MsgBox(NoName)
+                        MsgBox(check_msg)
                     End If
                 Catch ex2
                     If Not fo Is Nothing Then
