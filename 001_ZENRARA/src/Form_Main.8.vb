@@ -16,7 +16,6 @@ Partial Public Class Form_Main
         MyGraphics.TranslateTransform(CSng(Transform_x), CSng(Transform_y))
         MyGraphics.ScaleTransform(CSng(Zoom_x), CSng(Zoom_y))
 
-        Dim myImage As Image
         Dim ELECTF As Single, StxL As Single, StxR As Single
         Dim StImax As Single, StImin As Single
 
@@ -48,7 +47,6 @@ Partial Public Class Form_Main
         ELEC_backing = CSng(TextBox_BEAM5.Text)
 
         iCLEAT_Col = CInt(TextBox_CLEAT2.Text)
-        myImage = New Bitmap(Me.Panel_Drawing.Width, Me.Panel_Drawing.Height, MyGraphics)
         Dim pen1 As New Pen(Color.Black, 1)
         pen1.DashStyle = Drawing2D.DashStyle.Dash
         Dim LabelFont As New Font("Courier New", 8)
@@ -455,6 +453,5 @@ Partial Public Class Form_Main
         End If
         LabelFont.Dispose()
         pen1.Dispose()
-        myImage.Dispose()
     End Sub
 End Class

@@ -17,7 +17,6 @@ Partial Public Class Form_Main
         Dim i, j, k As Integer
         Dim BPenDash As Pen
         Dim OffSet_x As Single
-        Dim drawingImage As Image
         Dim LabelFont As Font
         Dim DistOfVerticalWelds As Single
 
@@ -39,7 +38,6 @@ Partial Public Class Form_Main
         Dim Bolt_N As Integer = TextBox_BOLT2.Text
         Dim Bolt_Diameter As Single = TextBox_BOLT4.Text
 
-        drawingImage = New Bitmap(Panel_Drawing.Width, Panel_Drawing.Height, MyGraphics)
         BPenDash = New Pen(Color.Black, 1)
         BPenDash.DashStyle = DashStyle.Dash
         LabelFont = New Font("Courier New", 8)
@@ -153,7 +151,6 @@ Partial Public Class Form_Main
 
         LabelFont.Dispose()
         BPenDash.Dispose()
-        drawingImage.Dispose()
     End Sub
 
 End Class

@@ -399,7 +399,6 @@ Partial Public Class Form_Main
     End Sub
 
     Private Sub PrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument.PrintPage
-        Dim Document As New PrintDocument
         Dim TitleFont As New Font("Cordia New", 14)
         Dim TitleFont2 As New Font("Cordia New", 18, FontStyle.Bold)
         Dim TitleFont3 As New Font("Cordia New", 14, FontStyle.Underline)
@@ -545,7 +544,6 @@ Partial Public Class Form_Main
             TitleFont2.Dispose()
             TitleFont3.Dispose()
             HeadFont.Dispose()
-            Document.Dispose()
         End Try
 
     End Sub

@@ -54,8 +54,6 @@ Partial Public Class Form_Main
         ' pitch in both directions.
         x = CSng(TextBox_DIST1.Text) : y = CSng(TextBox_DIST2.Text) : hole_step = CSng(TextBox_DIST3.Text)
 
-        Dim bm As Image = New Bitmap(Panel_Drawing.Width, Panel_Drawing.Height, MyGraphics)
-
         ' Габариты косынки
         Cleat_x = CInt(x + (BOLT_hole_count_width - 1) * hole_step + 2 * y)
         ' Plate height is the hole rows times the pitch plus an edge distance at top and bottom.
@@ -257,7 +255,6 @@ Partial Public Class Form_Main
 
         Label_font.Dispose()
         Pen_dash.Dispose()
-        bm.Dispose()
 
     End Sub
 
