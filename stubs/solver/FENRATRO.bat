@@ -1,8 +1,9 @@
 #!/bin/sh
 # FENRATRO.bat: a stand-in for the design solver of FENRATRO (004, Bending Splice Plate).
-# The design solver is a separate program and is not part of this repository. This script stands
-# in for it: it reads input.dat as FENRATRO writes it (Form_Main.9.vb), writes DUMP.out with each
-# ratio where FENRATRO reads it, and FENRATRO.out, a short report. The shared part is solver.awk.
+# The design solver is a separate program and is not part of this repository. This script stands in
+# for it: it reads input.dat as FENRATRO writes it (Form_Main.DesignRunAndFileMenu.vb), writes
+# DUMP.out with each ratio where FENRATRO reads it, and FENRATRO.out, a short report. The shared
+# part is solver.awk.
 # The tool passes its bin folder with a backslash, so the folder is taken from where this lies.
 d=$(dirname "$0")
 exec awk -v OUT="$d/FENRATRO.out" -v DUMP="$d/DUMP.out" -f "$d/solver.awk" -f /dev/stdin "$d/input.dat" <<'EOF'
@@ -92,7 +93,8 @@ END {
     if (note != "") { say(""); say("Notes"); printf "%s", note > OUT }
     close(OUT)
 
-    # DUMP.out as FENRATRO reads it (Form_Main.9.vb): line, field (15 characters each).
+    # DUMP.out as FENRATRO reads it (Form_Main.DesignRunAndFileMenu.vb): line, field (15 characters
+    # each).
     put(1, 3, r1); put(4, 2, r2); put(5, 1, r3); put(7, 2, r4); put(8, 1, r5)
     put(16, 3, r6); put(16, 5, r7); put(17, 3, r8); put(17, 4, r9); put(18, 2, r10)
     put(22, 2, r11); put(23, 1, r12)

@@ -1,8 +1,9 @@
 #!/bin/sh
 # NORROFEN.bat: a stand-in for the design solver of NORROFEN (002, Bending Moment End Plate).
-# The design solver is a separate program and is not part of this repository. This script stands
-# in for it: it reads input.dat as NORROFEN writes it (Form_Main.6.vb), writes DUMP.out with each
-# ratio where NORROFEN reads it, and NORROFEN.out, a short report. The shared part is solver.awk.
+# The design solver is a separate program and is not part of this repository. This script stands in
+# for it: it reads input.dat as NORROFEN writes it (Form_Main.Draw_BitmapAndDesignRun.vb), writes
+# DUMP.out with each ratio where NORROFEN reads it, and NORROFEN.out, a short report. The shared
+# part is solver.awk.
 # The tool passes its bin folder with a backslash, so the folder is taken from where this lies.
 d=$(dirname "$0")
 exec awk -v OUT="$d/NORROFEN.out" -v DUMP="$d/DUMP.out" -f "$d/solver.awk" -f /dev/stdin "$d/input.dat" <<'EOF'
@@ -64,7 +65,8 @@ END {
     if (note != "") { say(""); say("Notes"); printf "%s", note > OUT }
     close(OUT)
 
-    # DUMP.out as NORROFEN reads it (Form_Main.6.vb): line, field (15 characters each).
+    # DUMP.out as NORROFEN reads it (Form_Main.Draw_BitmapAndDesignRun.vb): line, field (15
+    # characters each).
     put(7, 4, r6); put(7, 2, r7); put(8, 1, r8); put(9, 3, r1); put(15, 4, r9)
     dump(15)
 }

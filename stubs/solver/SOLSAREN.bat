@@ -1,8 +1,9 @@
 #!/bin/sh
 # SOLSAREN.bat: a stand-in for the design solver of SOLSAREN (006, Welded Shear Plate).
-# The design solver is a separate program and is not part of this repository. This script stands
-# in for it: it reads input.dat as SOLSAREN writes it (Form_Main.5.vb), writes DUMP.out with each
-# ratio where SOLSAREN reads it, and SOLSAREN.out, a short report. The shared part is solver.awk.
+# The design solver is a separate program and is not part of this repository. This script stands in
+# for it: it reads input.dat as SOLSAREN writes it (Form_Main.DesignRunMenusAndButtons.vb), writes
+# DUMP.out with each ratio where SOLSAREN reads it, and SOLSAREN.out, a short report. The shared
+# part is solver.awk.
 # The tool passes its bin folder with a backslash, so the folder is taken from where this lies.
 d=$(dirname "$0")
 exec awk -v OUT="$d/SOLSAREN.out" -v DUMP="$d/DUMP.out" -f "$d/solver.awk" -f /dev/stdin "$d/input.dat" <<'EOF'
@@ -71,7 +72,8 @@ END {
     if (note != "") { say(""); say("Notes"); printf "%s", note > OUT }
     close(OUT)
 
-    # DUMP.out as SOLSAREN reads it (Form_Main.5.vb): line, field (15 characters each).
+    # DUMP.out as SOLSAREN reads it (Form_Main.DesignRunMenusAndButtons.vb): line, field (15
+    # characters each).
     put(1, 3, r1); put(3, 2, r2); put(4, 1, r3); put(5, 2, r4); put(6, 1, r5); put(13, 3, r6); put(15, 2, r7)
     dump(15)
 }

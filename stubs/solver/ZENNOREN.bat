@@ -1,8 +1,9 @@
 #!/bin/sh
 # ZENNOREN.bat: a stand-in for the design solver of ZENNOREN (007, Welded Shear Plate, weld version).
-# The design solver is a separate program and is not part of this repository. This script stands
-# in for it: it reads input.dat as ZENNOREN writes it (Form_Main.5.vb), writes DUMP.out with each
-# ratio where ZENNOREN reads it, and ZENNOREN.out, a short report. The shared part is solver.awk.
+# The design solver is a separate program and is not part of this repository. This script stands in
+# for it: it reads input.dat as ZENNOREN writes it (Form_Main.DesignRunMenusAndButtons.vb), writes
+# DUMP.out with each ratio where ZENNOREN reads it, and ZENNOREN.out, a short report. The shared
+# part is solver.awk.
 # The tool passes its bin folder with a backslash, so the folder is taken from where this lies.
 d=$(dirname "$0")
 exec awk -v OUT="$d/ZENNOREN.out" -v DUMP="$d/DUMP.out" -f "$d/solver.awk" -f /dev/stdin "$d/input.dat" <<'EOF'
@@ -67,7 +68,8 @@ END {
     if (note != "") { say(""); say("Notes"); printf "%s", note > OUT }
     close(OUT)
 
-    # DUMP.out as ZENNOREN reads it (Form_Main.5.vb): one ratio a line, field 1.
+    # DUMP.out as ZENNOREN reads it (Form_Main.DesignRunMenusAndButtons.vb): one ratio a line, field
+    # 1.
     put(1, 1, r1); put(2, 1, r2); put(3, 1, r3)
     dump(3)
 }

@@ -1,8 +1,9 @@
 #!/bin/sh
 # ZENRARA.bat: a stand-in for the design solver of ZENRARA (001, Angle Cleat Plate).
-# The design solver is a separate program and is not part of this repository. This script stands
-# in for it: it reads input.dat as ZENRARA writes it (Form_Main.10.vb), writes DUMP.out with each
-# ratio where ZENRARA reads it, and ZENRARA.out, a short report. The shared part is solver.awk.
+# The design solver is a separate program and is not part of this repository. This script stands in
+# for it: it reads input.dat as ZENRARA writes it (Form_Main.DesignRunAndMenus.vb), writes DUMP.out
+# with each ratio where ZENRARA reads it, and ZENRARA.out, a short report. The shared part is
+# solver.awk.
 # The tool passes its bin folder with a backslash, so the folder is taken from where this lies.
 d=$(dirname "$0")
 exec awk -v OUT="$d/ZENRARA.out" -v DUMP="$d/DUMP.out" -f "$d/solver.awk" -f /dev/stdin "$d/input.dat" <<'EOF'
@@ -77,7 +78,8 @@ END {
     if (note != "") { say(""); say("Notes"); printf "%s", note > OUT }
     close(OUT)
 
-    # DUMP.out as ZENRARA reads it (Form_Main.10.vb): line, field (15 characters each).
+    # DUMP.out as ZENRARA reads it (Form_Main.DesignRunAndMenus.vb): line, field (15 characters
+    # each).
     put(1, 3, r1); put(3, 2, r2); put(4, 1, r3); put(5, 2, r4); put(6, 1, r5)
     put(7, 3, r6); put(8, 2, r7); put(9, 1, r8); put(10, 2, r9)
     dump(10)
