@@ -345,7 +345,8 @@ Partial Public Class Form_Main
             If OpenFileDialog1.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
                 Dim solsarenFile As String = OpenFileDialog1.FileName
                 ' The file name is recorded before ReadFile runs, so a later Save overwrites this
-                ' file without asking, unless reading failed: ReadFile then sets Check_Save back to 0.
+                ' file without asking, unless reading failed: ReadFile then sets Check_Save back
+                ' to 0.
                 Check_Save = 1
                 File_Save = solsarenFile
                 ReadFile(solsarenFile)

@@ -133,7 +133,8 @@ Public Module Ui
         Dim bat = IO.Path.Combine(Application.StartupPath, "bin", name & ".bat")
         Dim script = IO.File.ReadAllText(bat)
         Dim culture = Thread.CurrentThread.CurrentCulture
-        ' Rewritten in place, the script keeps its run bit; $0 still names it, so it finds its folder.
+        ' Rewritten in place, the script keeps its run bit; $0 still names it, so it finds its
+        ' folder.
         IO.File.WriteAllText(bat, script.Replace("d=$(dirname ""$0"")", "sleep " & seconds & vbLf & "d=$(dirname ""$0"")"))
         Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         Try
