@@ -364,7 +364,9 @@ Partial Public Class Form_Main
                 ' gives 80.
                 Transform_x = Ordinate_x + (e.X - x1)
                 Transform_y = Ordinate_y + (e.Y - y1)
-                Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+                If CanDraw() = True Then
+                    Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+                End If
             End If
         End If
     End Sub
@@ -389,7 +391,9 @@ Partial Public Class Form_Main
             If e.Button = MouseButtons.Left Then
                 Transform_x = Ordinate_x + (e.X - x1)
                 Transform_y = Ordinate_y + (e.Y - y1)
-                Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
+                If CanDraw() = True Then
+                    Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10)
+                End If
             End If
         End If
     End Sub

@@ -6,8 +6,8 @@ Partial Public Class Form_Main
   ''' runs the "pianta" block and 1 runs the "aprospetto" block; any other value leaves only the
   ''' white background. All values are read from the text boxes on every call by implicit
   ''' conversion. An empty or non-numeric box therefore throws InvalidCastException after the
-  ''' background is cleared. Cleat_x, Cleat_y and the Flange_ values are not local and are
-  ''' overwritten on every call.
+  ''' background is cleared, so every caller checks CanDraw or FillAllData first. Cleat_x, Cleat_y
+  ''' and the Flange_ values are not local and are overwritten on every call.
   ''' </summary>
   Public Sub Panel_Draw(ByVal MyGraphics As Graphics, ByVal xPos As Integer, ByVal yPos As Integer)
     Dim k1 As Single

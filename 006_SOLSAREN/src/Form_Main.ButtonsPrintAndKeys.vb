@@ -121,7 +121,9 @@ Partial Public Class Form_Main
                 ' The offset is the offset at mouse-down plus the total drag so far.
                 Transform_x = Ordinate_x + (e.X - x1)
                 Transform_y = Ordinate_y + (e.Y - y1)
-                If sender Is Panel_Result Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10) Else Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+                If CanDraw() = True Then
+                    If sender Is Panel_Result Then Panel_Draw_Result(Panel_Result.CreateGraphics, 10, 10) Else Panel_Draw(Panel_Drawing.CreateGraphics, 10, 10)
+                End If
             End If
         End If
     End Sub

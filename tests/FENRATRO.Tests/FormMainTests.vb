@@ -98,6 +98,12 @@ Public Class FormMainTests
         F.TextBox_DIST3.Text = "90"
         Raise(F.TextBox_DIST3, "OnLeave", EventArgs.Empty)
         Assert.True(Ink(F.Panel_Drawing) > 0)
+
+        ' Pan mode stays on while a box is emptied from the keyboard; a drag then keeps the sketch.
+        F.Button_Pan.PerformClick()
+        F.TextBox_DIST1.Text = ""
+        Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 140, 90, 0))
+        Assert.True(Ink(F.Panel_Drawing) > 0)
     End Sub
 
     <Fact>

@@ -101,6 +101,11 @@ Public Class FormMainTests
         Raise(F.Panel_Drawing, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 100, 100, 0))
         Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 130, 90, 0))
         Assert.Equal({30, -10}, {Member(F, "Transform_x"), Member(F, "Transform_y")})
+
+        ' Pan mode stays on while a box is emptied from the keyboard; a drag then keeps the sketch.
+        F.TextBox_DIST1.Text = ""
+        Raise(F.Panel_Drawing, "OnMouseMove", New MouseEventArgs(MouseButtons.Left, 0, 140, 90, 0))
+        Assert.True(Ink(F.Panel_Drawing) > 0)
         Raise(F.Panel_Drawing, "OnMouseLeave", EventArgs.Empty)
         Assert.False(Member(F, "Moveflag"))
         Assert.Equal(Cursors.Default, F.Panel_Drawing.Cursor)
